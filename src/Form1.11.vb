@@ -1,0 +1,806 @@
+Imports System.Drawing.Imaging
+Imports System.IO
+Imports System.Drawing
+Imports System.Security.Cryptography
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Compares two image files by pixel content. On a match it keeps the one with more pixels,
+    ''' with file size breaking a tie, under the original's name, and deletes the other or moves it
+    ''' to "repetidos". Returns False when the images differ or cannot be loaded. Returns True after
+    ''' a match is handled, when either path does not exist, or when a later step throws and is
+    ''' logged.
+    ''' </summary>
+    Function ComparaPixels2(ByVal ArquivoOriginal As String, ByVal ArquivoRepetido As String)
+        LabelFase.Text = "7"
+
+        ' If either file is missing, nothing is copied or compared and the method goes straight to
+        ' the end.
+        If System.IO.File.Exists(ArquivoOriginal) And System.IO.File.Exists(ArquivoRepetido) Then
+            Dim a As Integer = 0
+            Dim b As Integer = 0
+            Dim TempOriginal As String
+            Dim TempRepetido As String
+            Dim TempBmp1 As System.IO.FileInfo
+            Dim TempTam1 As Long
+            Dim TempBmp2 As System.IO.FileInfo
+            Dim TempTam2 As Long
+            Dim tentaKariu As Integer
+            Dim o3Compress1 As Boolean
+            Dim o3Compress2 As Boolean
+            Try
+
+                Do
+                    ' The name changes only once per second, so the inner loop spins until the
+                    ' clock ticks whenever a file with the current bare name exists.
+                    TempOriginal = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
+                    Do While System.IO.File.Exists(TempOriginal)
+                        TempOriginal = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
+                    Loop
+                    Try
+                        ' The images are loaded from these copies because Image.FromFile keeps its
+                        ' file locked. Working from copies leaves the source files free to be
+                        ' renamed, moved or deleted further down. A failed copy is swallowed and
+                        ' retried with no limit, so this loop only ends once a copy succeeds.
+                        My.Computer.FileSystem.CopyFile(ArquivoOriginal, DirDiretorio.FullName + TempOriginal.ToString, True)
+                        Exit Do
+                    Catch ex As Exception
+
+                    End Try
+                Loop
+
+                Do
+                    ' Same scheme as the first copy, with its own prefix so the two copies never
+                    ' share a name.
+                    TempRepetido = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
+                    Do While System.IO.File.Exists(TempRepetido)
+                        TempRepetido = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
+                    Loop
+                    Try
+                        My.Computer.FileSystem.CopyFile(ArquivoRepetido, DirDiretorio.FullName + TempRepetido.ToString, True)
+                        Exit Do
+                    Catch ex As Exception
+
+                    End Try
+                Loop
+
+                LabelOriginal.Text = ArquivoOriginal.ToString
+                LabelComparar.Text = ArquivoRepetido.ToString
+
+                ' Byte sizes of the copies are read once. They drive the undersized-file check and
+                ' break the tie when both images have the same pixel count.
+                TempBmp1 = New System.IO.FileInfo(DirDiretorio.FullName + TempOriginal.ToString)
+                TempTam1 = TempBmp1.Length
+                TempBmp2 = New System.IO.FileInfo(DirDiretorio.FullName + TempRepetido.ToString)
+                TempTam2 = TempBmp2.Length
+                tentaKariu = 0
+
+                ' Both flags start True; a False marks a file that could not be used.
+                o3Compress1 = True
+                o3Compress2 = True
+
+                tentaKariu = 0
+                While True
+                    tentaKariu += 1
+                    Try
+                        ' Copies of 5 bytes or less are never loaded as images.
+                        If System.IO.File.Exists(DirDiretorio.FullName + TempOriginal.ToString) And System.IO.File.Exists(DirDiretorio.FullName + TempRepetido.ToString) And TempTam1 > 5 And TempTam2 > 5 Then
+                            Try
+                                PictureBox1.Image = Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString)
+                            Catch ex As Exception
+                                ' Sleeping 300 ms with DoEvents keeps the form responsive between
+                                ' attempts. Continue While jumps to the outer loop, which
+                                ' re-checks both copies and counts the attempt, giving up after 8.
+                                Threading.Thread.Sleep(300)
+                                System.Windows.Forms.Application.DoEvents()
+                                If tentaKariu < 8 Then
+                                    Continue While
+                                Else
+                                    o3Compress1 = False
+                                    LabelOriginal.Text = "..."
+                                    LabelComparar.Text = "..."
+                                    Return False
+                                End If
+                            End Try
+                            ' The counter is reset so the second image gets its own 8 attempts.
+                            tentaKariu = 0
+                            While True
+                                tentaKariu += 1
+                                Try
+                                    PictureBox2.Image = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString)
+                                    Exit While
+                                Catch ex As Exception
+                                    Threading.Thread.Sleep(300)
+                                    System.Windows.Forms.Application.DoEvents()
+                                    If tentaKariu < 8 Then
+                                        Continue While
+                                    Else
+                                        o3Compress2 = False
+                                        LabelOriginal.Text = "..."
+                                        LabelComparar.Text = "..."
+                                        Return False
+                                    End If
+                                End Try
+                            End While
+
+                            If PictureBox1.Image Is Nothing Or PictureBox2.Image Is Nothing Then
+                                Return False
+                            End If
+
+
+                            If o3Compress1 = False And o3Compress2 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+
+                                Return False
+                            End If
+
+                            If o3Compress1 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Try
+                                    Dim NomeTemp21 As String
+                                    NomeTemp21 = Replace(ArquivoOriginal.ToString, DirDiretorio.FullName, "", 1, -1, vbBinaryCompare)
+                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp21.ToString)
+                                Catch ex As Exception
+
+                                End Try
+                                Return False
+                            End If
+
+
+                            If o3Compress2 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Return False
+                            End If
+
+                            Ratio = W / H
+
+                        Else
+                            ' An undersized file is treated as broken and its source is deleted.
+                            ' The flags set here decide what happens to the other file below.
+                            If TempTam1 < 5 Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                o3Compress1 = False
+                            End If
+                            If TempTam2 < 5 Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                o3Compress2 = False
+                            End If
+
+
+                            ' Files already deleted above make these deletes throw. The exception
+                            ' is swallowed before TotalRemovido is incremented, so each file is
+                            ' counted once.
+                            If o3Compress1 = False And o3Compress2 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Return False
+                            End If
+
+
+                            If o3Compress1 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Try
+                                    Dim NomeTemp1 As String
+                                    ' RenameFile takes a bare name, so the folder prefix is
+                                    ' stripped: "C:\fotos\a.jpg" with DirDiretorio.FullName
+                                    ' "C:\fotos\" gives "a.jpg". The repeat then takes over the
+                                    ' deleted original's name.
+                                    NomeTemp1 = Replace(ArquivoOriginal.ToString, DirDiretorio.FullName, "", 1, -1, vbBinaryCompare)
+                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp1.ToString)
+                                Catch ex As Exception
+
+                                End Try
+                                Return False
+                            End If
+
+
+                            If o3Compress2 = False Then
+                                Try
+                                    My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                    TotalRemovido += 1
+                                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                                Catch ex As Exception
+
+                                End Try
+                                Return False
+                            End If
+
+                        End If
+                        ' One pass is enough once both images have loaded or the undersized-file
+                        ' handling finished without returning.
+                        Exit While
+
+                    Catch ex As Exception
+                        Return False
+                    End Try
+                End While
+
+                Try
+                    Try
+                        ' Pixel counts are taken from the files before both images are scaled to
+                        ' W×H below. After scaling they would always be equal and the
+                        ' keep-the-larger decision would have nothing to go on. The product is an
+                        ' Integer, so an image above Integer.MaxValue pixels throws and the method
+                        ' returns False.
+                        a = Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString).Width * Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString).Height
+                    Catch ex As Exception
+                        Return False
+                    End Try
+                    Try
+                        b = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString).Width * Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString).Height
+                    Catch ex As Exception
+                        Return False
+                    End Try
+
+                    tentaKariu = 0
+                    While True
+                        tentaKariu += 1
+                        ' A failed scale is retried immediately, without a pause. After 8 attempts
+                        ' the error is logged as ErroK and the comparison goes on with whatever
+                        ' images the boxes hold.
+                        If PictureBox1.Image Is Nothing Or PictureBox2.Image Is Nothing Then
+                            Return False
+                        End If
+                        Try
+                            ' Both images are resampled to W×H so the pixel comparison works on
+                            ' bitmaps of equal size, whatever the source dimensions.
+                            PictureBox2.Image = New Bitmap(PictureBox2.Image, New Size(W, H))
+                            PictureBox1.Image = New Bitmap(PictureBox1.Image, New Size(W, H))
+                            ' The pause and DoEvents let the form repaint the scaled images before
+                            ' the comparison starts.
+                            Threading.Thread.Sleep(300)
+                            System.Windows.Forms.Application.DoEvents()
+                            Exit While
+                        Catch ex As Exception
+                            If tentaKariu < 8 Then
+                                Continue While
+                            Else
+                                RichTextBoxErros.Text &= "ErroK: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                Exit While
+                            End If
+                        End Try
+                    End While
+
+                    Cursor = Cursors.WaitCursor
+
+                    Try
+                        ' ContagemA, ContagemB and ContagemC are read right after this call and
+                        ' converted with CInt, so each must convert to an integer at that point.
+                        ' Any exception here ends the method with False.
+                        Diff1((ConvertToARGB(CType(PictureBox1.Image, Bitmap))), (ConvertToARGB(CType(PictureBox2.Image, Bitmap))))
+                    Catch
+                        Return False
+                    End Try
+
+                    Cursor = Cursors.Default
+
+                    Dim NomeTemp As String
+                    ' This is the original's name relative to DirDiretorio, and whichever file is
+                    ' kept ends up under it. Replace compares case-sensitively by default, so the
+                    ' prefix must match DirDiretorio.FullName exactly. The folder path is joined
+                    ' to names without a separator throughout, so FullName must end in a
+                    ' backslash.
+                    NomeTemp = Replace(ArquivoOriginal.ToString, DirDiretorio.FullName, "")
+
+                    Dim Percentagem As Integer = 0
+
+                    ' The pair counts as identical only when both ratios stay under 5% of
+                    ' ContagemC. With ContagemC at zero the divisions give Infinity or NaN instead
+                    ' of throwing, every comparison is False, and the pair goes to the "different"
+                    ' branch.
+                    If CInt(ContagemA.ToString) / CInt(ContagemC.ToString) < 0.05 And CInt(ContagemB.ToString) / CInt(ContagemC.ToString) < 0.05 Then
+
+                        ' Division binds tighter than addition, so only the second ratio is
+                        ' halved. With ContagemA=300, ContagemB=200 and ContagemC=10000 this is
+                        ' 100 - (0.03 + 0.02 / 2) * 100 = 96.
+                        Percentagem = 100 - ((CInt(ContagemA.ToString) / CInt(ContagemC.ToString) + CInt(ContagemB.ToString) / CInt(ContagemC.ToString) / 2) * 100)
+
+
+                        LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança"
+
+                        LabelPercent.Text = Percentagem.ToString + "%"
+                        LabelPercent.ForeColor = Color.Chartreuse
+                        LabelOriginal.ForeColor = Color.YellowGreen
+                        LabelComparar.ForeColor = Color.YellowGreen
+                        LabelSemelhanca.ForeColor = Color.YellowGreen
+
+                        Dim TempTemp As String
+                        ' This third name parks the original while its name is handed to the
+                        ' repeat. It uses the same once-per-second wait as the copies.
+                        TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
+                        Do While System.IO.File.Exists(TempTemp)
+                            TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
+                        Loop
+
+                        ' The original has fewer pixels, so the repeat is kept. The original's
+                        ' name must be vacated first, by renaming it to TempTemp, before the
+                        ' repeat can be renamed onto it. Only then is the file in TempTemp deleted
+                        ' or moved to "repetidos".
+                        If a < b Then
+
+
+                            If CheckBoxEliminaRepetidas.Checked = True Then
+
+                                ' Retries without limit, logging each failure, until the renamed
+                                ' file appears in DirDiretorio.
+                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                    Try
+                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
+                                        If System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString) Then
+                                            Exit Do
+                                        End If
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro1: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Loop
+                                Try
+                                    ' RenameFile rejects a new name that contains a path, so this
+                                    ' step needs ArquivoOriginal to sit directly in DirDiretorio
+                                    ' rather than in a subfolder.
+                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro2: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+
+                                If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString) Then
+                                    Try
+                                        Dim NomeTemp1 As String
+                                        NomeTemp1 = NomeTemp.ToString
+                                        Dim TempAlfabeto As String = s
+                                        Dim TempLetra As Char
+                                        For Each TempLetra In TempAlfabeto
+                                            If interrompe = True Then interrompe = False : Exit For
+                                            NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                            If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
+                                        Next
+                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro3: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Else
+                                    Try
+                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro4: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                End If
+
+                                LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "Removendo repetido"
+                                PictureBox1.Image = Nothing
+                                PictureBox2.Image = Nothing
+                                Return True
+                            End If
+
+                            Do Until System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString)
+                                Try
+                                    My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
+                                    If System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString) Then
+                                        Exit Do
+                                    End If
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro5: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            Loop
+                            Try
+                                My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp.ToString)
+                            Catch ex As Exception
+                                RichTextBoxErros.Text &= "Erro6: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                            End Try
+
+                            If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString) Then
+                                Try
+                                    Dim NomeTemp1 As String
+                                    NomeTemp1 = NomeTemp.ToString
+                                    Dim TempAlfabeto As String = s
+                                    Dim TempLetra As Char
+                                    ' Picks the first character of s whose suffixed name is free
+                                    ' in "repetidos"; with the character x, "a.jpg" becomes
+                                    ' "ax.jpg". Replace is case-sensitive here, so only a
+                                    ' lowercase ".jpg" gets the suffix. If interrompe is set, the
+                                    ' flag is cleared and the search stops with the candidate from
+                                    ' the previous pass.
+                                    For Each TempLetra In TempAlfabeto
+                                        If interrompe = True Then interrompe = False : Exit For
+                                        NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                        If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
+                                    Next
+                                    ' The smaller original, parked under TempTemp, is what goes
+                                    ' into "repetidos". If every candidate name was taken,
+                                    ' NomeTemp1 holds the last one. MoveFile does not overwrite by
+                                    ' default, so the move fails and is logged as Erro7.
+                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro7: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            Else
+                                Try
+                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro8: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            End If
+
+                            LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "Movendo repetido"
+                            PictureBox1.Image = Nothing
+                            PictureBox2.Image = Nothing
+                            TotalMovido += 1
+                            LabelTotalMovidoParaRepetidos.Text = TotalMovido.ToString
+                            Return True
+
+                        End If
+
+                        ' The repeat has fewer pixels, so the original stays in place and no
+                        ' rename is needed. Only the repeat is deleted or moved.
+                        If b < a Then
+
+                            If CheckBoxEliminaRepetidas.Checked = True Then
+
+                                Try
+                                    If Not System.IO.Directory.Exists(DirDiretorio.FullName + "repetidos") Then System.IO.Directory.CreateDirectory(DirDiretorio.FullName + "repetidos")
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro9: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+
+                                If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString) Then
+                                    Try
+                                        Dim NomeTemp1 As String
+                                        NomeTemp1 = NomeTemp.ToString
+                                        Dim TempAlfabeto As String = s
+                                        Dim TempLetra As Char
+                                        For Each TempLetra In TempAlfabeto
+                                            If interrompe = True Then interrompe = False : Exit For
+                                            NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                            If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
+                                        Next
+                                        My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro10: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Else
+                                    Try
+                                        My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro11: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                End If
+
+                                LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "Removendo repetido"
+                                PictureBox1.Image = Nothing
+                                PictureBox2.Image = Nothing
+                                Return True
+                            End If
+
+                            Try
+                                If Not System.IO.Directory.Exists(DirDiretorio.FullName + "repetidos") Then System.IO.Directory.CreateDirectory(DirDiretorio.FullName + "repetidos")
+                            Catch ex As Exception
+                                RichTextBoxErros.Text &= "Erro12: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                            End Try
+
+                            If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString) Then
+                                Try
+                                    Dim NomeTemp1 As String
+                                    NomeTemp1 = NomeTemp.ToString
+                                    Dim TempAlfabeto As String = s
+                                    Dim TempLetra As Char
+                                    For Each TempLetra In TempAlfabeto
+                                        If interrompe = True Then interrompe = False : Exit For
+                                        NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                        If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
+                                    Next
+                                    My.Computer.FileSystem.MoveFile(ArquivoRepetido.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro13: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            Else
+                                Try
+                                    My.Computer.FileSystem.MoveFile(ArquivoRepetido.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro14: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            End If
+
+                            LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "Movendo repetido"
+                            PictureBox1.Image = Nothing
+                            PictureBox2.Image = Nothing
+                            TotalMovido += 1
+                            LabelTotalMovidoParaRepetidos.Text = TotalMovido.ToString
+                            Return True
+                        End If
+
+                        ' With equal pixel counts, the byte sizes of the copies decide. Only a
+                        ' strictly larger repeat takes the original's place. Equal sizes fall
+                        ' through to the code below, which drops the repeat.
+                        If b = a Then
+                            If TempTam1 < TempTam2 Then 'a<b  !!!! Atenção é o contrário
+
+                                If CheckBoxEliminaRepetidas.Checked = True Then
+
+                                    Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                        Try
+                                            My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
+                                            If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
+                                        Catch ex As Exception
+                                            RichTextBoxErros.Text &= "Erro15: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        End Try
+                                    Loop
+                                    Try
+                                        My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp.ToString)
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro16: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+
+                                    If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString) Then
+                                        Try
+                                            Dim NomeTemp1 As String
+                                            NomeTemp1 = NomeTemp.ToString
+                                            Dim TempAlfabeto As String = s
+                                            Dim TempLetra As Char
+                                            For Each TempLetra In TempAlfabeto
+                                                If interrompe = True Then interrompe = False : Exit For
+                                                NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                                If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
+                                            Next
+                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                            TotalRemovido += 1
+                                            LabelTotalRemovido.Text = TotalRemovido.ToString
+                                        Catch ex As Exception
+                                            RichTextBoxErros.Text &= "Erro17: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        End Try
+                                    Else
+                                        Try
+                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName & TempTemp.ToString)
+                                            TotalRemovido += 1
+                                            LabelTotalRemovido.Text = TotalRemovido.ToString
+                                        Catch ex As Exception
+                                            RichTextBoxErros.Text &= "Erro18: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        End Try
+                                    End If
+
+                                    ' The byte difference is converted to Integer. A difference
+                                    ' beyond Integer.MaxValue throws and is logged as Erro31.
+                                    LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "O novo é maior = +" + CInt(TempTam2 - TempTam1).ToString + vbNewLine + "Removendo repetido"
+                                    PictureBox1.Image = Nothing
+                                    PictureBox2.Image = Nothing
+                                    Return True
+                                End If
+
+                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                    Try
+                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
+                                        If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro19: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Loop
+                                Try
+                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro20: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                                If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString) Then
+                                    Try
+                                        Dim NomeTemp1 As String
+                                        NomeTemp1 = NomeTemp.ToString
+                                        Dim TempAlfabeto As String = s
+                                        Dim TempLetra As Char
+                                        For Each TempLetra In TempAlfabeto
+                                            If interrompe = True Then interrompe = False : Exit For
+                                            NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                            If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString) Then Exit For
+                                        Next
+                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString)
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro21: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Else
+                                    Try
+                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro22: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                End If
+
+                                LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "O novo é maior = +" + CInt(TempTam2 - TempTam1).ToString + vbNewLine + "Movendo repetido"
+                                PictureBox1.Image = Nothing
+                                PictureBox2.Image = Nothing
+                                TotalMovido += 1
+                                LabelTotalMovidoParaRepetidos.Text = TotalMovido.ToString
+                                Return True
+
+                            End If
+
+                            ' Reached when the repeat's copy is not larger than the original's.
+                            ' The original keeps its name untouched, and the repeat is deleted or
+                            ' moved as in the b < a case.
+                            If CheckBoxEliminaRepetidas.Checked = True Then
+
+                                Try
+                                    If Not System.IO.Directory.Exists(DirDiretorio.FullName + "repetidos") Then System.IO.Directory.CreateDirectory(DirDiretorio.FullName + "repetidos")
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro23: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+
+                                If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString) Then
+                                    Try
+                                        Dim NomeTemp1 As String
+                                        NomeTemp1 = NomeTemp.ToString
+                                        Dim TempAlfabeto As String = s
+                                        Dim TempLetra As Char
+                                        For Each TempLetra In TempAlfabeto
+                                            If interrompe = True Then interrompe = False : Exit For
+                                            NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                            If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
+                                        Next
+                                        My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro24: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                Else
+                                    Try
+                                        My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
+                                        TotalRemovido += 1
+                                        LabelTotalRemovido.Text = TotalRemovido.ToString
+                                    Catch ex As Exception
+                                        RichTextBoxErros.Text &= "Erro25: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    End Try
+                                End If
+
+                                LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "O novo é maior = +" + CInt(TempTam2 - TempTam1).ToString + vbNewLine + "Removendo repetido"
+                                PictureBox1.Image = Nothing
+                                PictureBox2.Image = Nothing
+                                Return True
+                            End If
+
+
+                            Try
+                                If Not System.IO.Directory.Exists(DirDiretorio.FullName + "repetidos") Then System.IO.Directory.CreateDirectory(DirDiretorio.FullName + "repetidos")
+                            Catch ex As Exception
+                                RichTextBoxErros.Text &= "Erro26: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                            End Try
+
+                            If System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString) Then
+                                Try
+                                    Dim NomeTemp1 As String
+                                    NomeTemp1 = NomeTemp.ToString
+                                    Dim TempAlfabeto As String = s
+                                    Dim TempLetra As Char
+                                    For Each TempLetra In TempAlfabeto
+                                        If interrompe = True Then interrompe = False : Exit For
+                                        NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
+                                        If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
+                                    Next
+                                    My.Computer.FileSystem.MoveFile(ArquivoRepetido.ToString, DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro27: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            Else
+                                Try
+                                    My.Computer.FileSystem.MoveFile(ArquivoRepetido.ToString, DirDiretorio.FullName + "repetidos\" & NomeTemp.ToString)
+                                Catch ex As Exception
+                                    RichTextBoxErros.Text &= "Erro28: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                End Try
+                            End If
+
+                            LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança" + vbNewLine + "O novo é maior = +" + CInt(TempTam2 - TempTam1).ToString + vbNewLine + "Movendo repetido"
+                            PictureBox1.Image = Nothing
+                            PictureBox2.Image = Nothing
+                            TotalMovido += 1
+                            LabelTotalMovidoParaRepetidos.Text = TotalMovido.ToString
+                            Return True
+                        End If
+
+                    Else
+                        Try
+                            ' Whichever ratio is at most 1 is used, so the score stays within 0 to
+                            ' 100. For example, ContagemA+ContagemB=2000 and ContagemC=10000 give
+                            ' 20. If all three counts are zero, 0/0 is NaN, converting it to
+                            ' Integer throws, and Erro29 is logged.
+                            If CInt(ContagemC.ToString) > CInt(ContagemA.ToString) + CInt(ContagemB.ToString) Then
+                                Percentagem = ((CInt(ContagemA.ToString) + CInt(ContagemB.ToString)) / CInt(ContagemC.ToString)) * 100
+                            Else
+                                Percentagem = (CInt(ContagemC.ToString) / (CInt(ContagemA.ToString) + CInt(ContagemB.ToString))) * 100
+                            End If
+                            LabelSemelhanca.Text = "Arquivos diferentes -> " + Percentagem.ToString + "% de semelhança"
+                            LabelSemelhanca.ForeColor = Color.DodgerBlue
+                            LabelPercent.Text = Percentagem.ToString + "%"
+                            LabelPercent.ForeColor = Color.Red
+                            LabelOriginal.ForeColor = Color.DodgerBlue
+                            LabelComparar.ForeColor = Color.DodgerBlue
+                        Catch ex As Exception
+                            RichTextBoxErros.Text &= "Erro29: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                        End Try
+                        PictureBox1.Image = Nothing
+                        PictureBox2.Image = Nothing
+                        Return False
+                    End If
+                Catch ex As Exception
+                    ' An error at this stage is logged, and control falls through to the final
+                    ' Return True.
+                    PictureBox1.Image = Nothing
+                    PictureBox2.Image = Nothing
+                    RichTextBoxErros.Text &= "Erro31: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                End Try
+            Catch ex As Exception
+                PictureBox1.Image = Nothing
+                PictureBox2.Image = Nothing
+                RichTextBoxErros.Text &= "Erro32: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+            End Try
+        End If
+
+        ' Reached when either path does not exist or after a logged error. The images are cleared
+        ' and True is returned even though no comparison finished.
+        PictureBox1.Image = Nothing
+        PictureBox2.Image = Nothing
+
+        Return True
+    End Function
+
+End Class
