@@ -1,7 +1,6 @@
 Imports System
 Imports System.IO
 Imports System.Drawing.Image
-Imports System.IO.FileInfo
 Imports System.Drawing.Drawing2D
 Imports System.Runtime.InteropServices
 Partial Public Class Form1

@@ -53,10 +53,6 @@ Partial Public Class Form1
     Dim Extensao As String = " "
     Dim RTBOfileAtivo As Boolean = True
 
-    <System.Runtime.InteropServices.DllImport("user32.dll", EntryPoint:="SendMessage", CharSet:=System.Runtime.InteropServices.CharSet.Auto, SetLastError:=True)>
-    Public Shared Function SendMessage(hWnd As System.IntPtr, msg As Integer, wParam As Integer, lParam As Integer) As Integer
-    End Function
-
     Public Sub New()
         WorkerSupportsCancellation = True
         InitializeComponent()

@@ -553,7 +553,7 @@ Partial Public Class Form1
             ' interrompe is cleared as soon as it is seen, so a stop request ends only this run
             ' and not the next one. In this method the flag is checked only here: the passes
             ' before and after the accent loop run to the end regardless.
-            For Each Letra As Char In Cedilha 'A-Z
+            For Each Letra As Char In u 'A-Z
                 If interrompe = True Then
                     interrompe = False
                     Exit For
