@@ -89,4 +89,68 @@ Partial Public Class Form1
         Return False
     End Function
 
+    Private Sub Button2_Click(sender As Object, e As System.EventArgs) Handles Button2.Click
+        interrompe = True
+    End Sub
+
+    Private Sub ButtonLimpaAba1_Click(sender As Object, e As System.EventArgs) Handles ButtonLimpaAba1.Click
+        TextBoxExpressaoOriginal.Text = ""
+        TextBoxExpressaoSubstituta.Text = ""
+        TextBoxContenhaTexto.Text = ""
+        TextBoxInserirNoInicio.Text = ""
+        TextBoxAntesDepois.Text = ""
+        TotalRenomeado = 0
+        TotalMovido = 0
+        TotalRemovido = 0
+        LabelContagem.Text = "0 / 0"
+        LabelTotalRenomeado.Text = 0
+        LabelTotalMovidoParaRepetidos.Text = 0
+        LabelTotalRemovido.Text = 0
+        LabelAndamentodasBuscas.Text = "..."
+        LabelNomeAntigo.Text = "..."
+        LabelNomeNovo.Text = "..."
+        ProgressBar1.Value = 0
+        LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+    End Sub
+
+    Private Sub ButtonSaiAba1_Click(sender As Object, e As System.EventArgs) Handles ButtonSaiAba1.Click
+        Close()
+    End Sub
+
+    Private Sub Button7_Click(sender As Object, e As System.EventArgs) Handles Button7.Click
+        GroupBox7.ForeColor = Color.DodgerBlue
+        For Each Caixa As CheckBox In GroupBox7.Controls.OfType(Of CheckBox)()
+            Caixa.ForeColor = If(Caixa.Checked, Color.Chartreuse, Color.DodgerBlue)
+            If Caixa.Checked Then GroupBox7.ForeColor = Color.Chartreuse
+        Next
+    End Sub
+
+    Private Sub CheckBoxLoopingDigitos3_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxLoopingDigitos3.CheckedChanged
+        Dim Cor As Color = If(CheckBoxLoopingDigitos3.Checked, Color.Chartreuse, Color.DodgerBlue)
+        GroupBox7.ForeColor = Cor
+        CheckBoxLoopingDigitos3.ForeColor = Cor
+        Label58.ForeColor = Cor
+        Label59.ForeColor = Cor
+        Label49.ForeColor = Cor
+        Label33.ForeColor = Cor
+    End Sub
+
+    'marcada = Chartreuse, desmarcada = DodgerBlue; as do GroupBox7 também pintam o grupo
+    Private Sub CheckBoxCor_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxCaractereCoringa2.CheckedChanged, CheckBoxCaractereCoringa3.CheckedChanged, CheckBoxCaractereCoringa4.CheckedChanged,
+            CheckBoxComparaImagens.CheckedChanged, CheckBoxEliminaRepetidas.CheckedChanged, CheckBoxRepeteAteZerar.CheckedChanged, CheckBoxSubs.CheckedChanged, CheckBoxEliminaPequenos.CheckedChanged
+        Dim Caixa As CheckBox = sender
+        Caixa.ForeColor = If(Caixa.Checked, Color.Chartreuse, Color.DodgerBlue)
+        If Caixa.Parent Is GroupBox7 Then GroupBox7.ForeColor = Caixa.ForeColor
+    End Sub
+
+    'acréscimo dinâmico: 0 dígitos no original = todas as larguras até a do substituto
+    Private Sub CheckBoxAcrescimoDinamico_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxAcrescimoDinamico1.CheckedChanged, CheckBoxAcrescimoDinamico2.CheckedChanged, CheckBoxAcrescimoDinamico3.CheckedChanged
+        Dim Digitos As TextBox = If(sender Is CheckBoxAcrescimoDinamico1, TextBoxLoopDigitos1Original, If(sender Is CheckBoxAcrescimoDinamico2, TextBoxLoopDigitos2Original, TextBoxLoopDigitos3Original))
+        Digitos.Text = If(sender.Checked, 0, 1)
+    End Sub
+
+    Private Sub CheckBoxMostra_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxMostra.CheckedChanged
+        Me.Size = If(CheckBoxMostra.Checked, New System.Drawing.Size(1128, 764), New System.Drawing.Size(874, 764))
+    End Sub
+
 End Class

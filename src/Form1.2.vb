@@ -76,6 +76,7 @@ Partial Public Class Form1
         LabelTotalMovidoParaRepetidos.Text = 0
         LabelTotalRenomeado.Text = 0
         LabelAndamentodasBuscas.Text = "..."
+        Extensao = TextBoxExtensao.Text
 
         While True
             Try

@@ -46,6 +46,7 @@ Partial Public Class Form1
                             ' The flag is cleared when it is honored, so one stop request ends
                             ' only the loop that sees it first. The loops in TurboFaseB1 then read
                             ' False and carry on.
+                            Application.DoEvents()
                             If interrompe Then
 
                                 interrompe = False
@@ -221,6 +222,7 @@ Salta:
             cont = 0
             ProgressBar1.Value = 0
             For Each ArquivosChecados8m44 As String In Dim8m44
+                Application.DoEvents()
                 If interrompe Then
 
                     interrompe = False
@@ -230,10 +232,9 @@ Salta:
                 cont = cont + 1
 
                 ProgressBar1.Maximum = 100
-                ' cont is raised before this line, so the bar reaches 100 % when cont equals
-                ' TotalNaPasta. TotalNaPasta is not set on this path; it keeps the count from
-                ' earlier work.
-                ProgressBar1.Value = (cont * 100) / TotalNaPasta
+                ' cont is raised before this line, so the bar reaches 100 % on the last entry of
+                ' the split list.
+                ProgressBar1.Value = (cont * 100) / Dim8m44.Length
 
                 ChangeProgBarColor(ProgressBar1, Form1.ProgressBarColor.Green)
                 LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
@@ -524,6 +525,7 @@ Salta:
             ' 2, the numbers are "1".."9", then "01".."20".
             If CInt(TextBoxLoopDigitos1Original.Text) = 0 Then
                 For KX = 1 To CInt(TextBoxLoopDigitos1Substituto.Text)
+                    Application.DoEvents()
                     If interrompe Then
                         interrompe = False
                         Exit For
@@ -534,6 +536,7 @@ Salta:
                         Fim1 = CInt(TextBoxLoopFim1.Text)
                     End If
                     For K = CInt(TextBoxLoopInicio1.Text) To Fim1
+                        Application.DoEvents()
                         If interrompe Then
                             interrompe = False
                             Exit For
@@ -581,6 +584,7 @@ Salta:
                     Fim1 = CInt(TextBoxLoopFim1.Text)
                 End If
                 For K = CInt(TextBoxLoopInicio1.Text) To Fim1
+                    Application.DoEvents()
                     If interrompe Then
                         interrompe = False
                         Exit For

@@ -39,6 +39,7 @@ Partial Public Class Form1
                     ' The flag is cleared as it is read, so one stop request ends only the loop
                     ' that sees it first. The enclosing width loop and the caller still see False
                     ' and go on.
+                    Application.DoEvents()
                     If interrompe = True Then 'stop
                         interrompe = False
                         Exit For
@@ -53,6 +54,7 @@ Partial Public Class Form1
                     ' zero times.
                     For L = TextBoxLoopInicio2.Text To NX
 
+                        Application.DoEvents()
                         If interrompe = True Then 'stop
                             interrompe = False
                             Exit For
@@ -110,6 +112,7 @@ Partial Public Class Form1
 
                 For L = TextBoxLoopInicio2.Text To NX
 
+                    Application.DoEvents()
                     If interrompe = True Then 'stop
                         interrompe = False
                         Exit For
@@ -190,6 +193,7 @@ Partial Public Class Form1
 
                     ' In this branch the stop flag is checked only once per width, so a stop
                     ' request takes effect after the current M range finishes.
+                    Application.DoEvents()
                     If interrompe = True Then 'stop
                         interrompe = False
                         Exit For
@@ -264,6 +268,7 @@ Partial Public Class Form1
 
                 For M = TextBoxLoopInicio3.Text To NX
 
+                    Application.DoEvents()
                     If interrompe = True Then 'stop
                         interrompe = False
                         Exit For
@@ -433,8 +438,9 @@ Partial Public Class Form1
                     LabelFase.Text = "1.9"
 
                     'somatoria
-                    For Each C In "____"
+                    For Each C In s
 
+                        Application.DoEvents()
                         If interrompe = True Then 'stop
                             interrompe = False
                             Exit For
@@ -472,8 +478,9 @@ Partial Public Class Form1
                     LabelFase.Text = "1.10"
 
                     'alfa 3
-                    For Each CA In "###"
+                    For Each CA In v
 
+                        Application.DoEvents()
                         If interrompe = True Then 'stop
                             interrompe = False
                             Exit For
@@ -509,8 +516,9 @@ Partial Public Class Form1
                     LabelFase.Text = "1.11"
 
                     'alfa 4
-                    For Each CA2 In "=========================="
+                    For Each CA2 In z
 
+                        Application.DoEvents()
                         If interrompe = True Then 'stop
                             interrompe = False
                             Exit For
@@ -546,8 +554,9 @@ Partial Public Class Form1
                     LabelFase.Text = "1.12"
 
                     'alfa ultim
-                    For Each CA3 In "@@@@@@@@@@@@@@@@@@@@@@@@@@@" 'para ultimODDddd da fila (precisa ser ímpar)
+                    For Each CA3 In y
 
+                        Application.DoEvents()
                         If interrompe = True Then 'stop
                             interrompe = False
                             Exit For

@@ -7,6 +7,7 @@ Partial Public Class Form1
 
     ' ---- Cam4Naming
     Private Sub BWC4names_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWC4names.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWC4names_DoWork), sender, e) : Return
 
         Dim SomatoriaGeral As Integer = 0
         ' A three-letter pattern such as "*.flv" also matches longer extensions that start with
@@ -20,6 +21,7 @@ Partial Public Class Form1
             For D = 0 To oFileInfoCollection.Length - 1 Step +1
 
                 ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
+                Application.DoEvents()
                 If interrompe Then
                     ' Cleared so the next batch does not stop at once.
                     interrompe = False
@@ -216,6 +218,7 @@ Partial Public Class Form1
             Label44.Text = My.Computer.FileSystem.CurrentDirectory & "\"
             Me.DirDiretorio = New System.IO.DirectoryInfo(My.Computer.FileSystem.CurrentDirectory & "\")
         End If
+        Me.DirDiretorioSubsRaiz = Me.DirDiretorio
     End Sub
 
 
@@ -275,6 +278,7 @@ Partial Public Class Form1
 
 
     Private Sub BWMacros_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BWMacros.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWMacros_DoWork), sender, e) : Return
 
         ' Re-enabled at the end of the single-folder branch.
         TextBoxDimensao1.Enabled = False
@@ -402,7 +406,7 @@ PulaPasta:
 
                 ' Reached when the loop ends or is stopped; points both directories back at the
                 ' chosen folder so the next run starts from there.
-                Label44.Text = FolderBrowserDialog1.SelectedPath & "\"
+                Label44.Text = DirDiretorioSubsRaiz.ToString
                 Me.DirDiretorio = New System.IO.DirectoryInfo(Label44.Text)
                 Me.DirDiretorioSubsRaiz = New System.IO.DirectoryInfo(Label44.Text)
 

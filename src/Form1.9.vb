@@ -3,6 +3,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub BWCorrigeRepeticoes_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWCorrigeRepeticoes.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWCorrigeRepeticoes_DoWork), sender, e) : Return
 
         Try
             Dim TotalRepetidosRenomeado As Integer = 0
@@ -14,6 +15,7 @@ Partial Public Class Form1
                 For Indice As Integer = 0 To FileNameToExtension.Length - 1
                     ' The flag is cleared as the loop exits, so the next run starts without a
                     ' pending stop.
+                    Application.DoEvents()
                     If interrompe = True Then interrompe = False : Exit For
                     ProgressBar1.Maximum = 100
                     ' CInt rounds half to even. Item 25 of 200 gives 12.5, which shows as 12 %.
@@ -32,8 +34,10 @@ Partial Public Class Form1
                             ' or fewer are never checked. For a 20-character name, i runs from 1
                             ' to 10.
                             For i As Integer = 1 To FileNameToString.Name.Length - 10 'deslocamento 5 letras
+                                Application.DoEvents()
                                 If interrompe = True Then interrompe = False : Exit For
                                 For j As Integer = 4 To FileNameToString.Name.Length
+                                    Application.DoEvents()
                                     If interrompe = True Then interrompe = False : Exit For
                                     If i < FileNameToString.Name.Length - 5 Then '' se não é o úlltimo
                                         ' Mid takes j + 1 characters from position i, so a segment

@@ -33,6 +33,20 @@ Module Programa
         Application.DoEvents()
     End Sub
 
+    Sub Inicia(Janela As Form1)
+        Janela.ButtonIniciaAba1.PerformClick()
+        Espera(Janela)
+    End Sub
+
+    Sub Imagem(Pasta As String, Nome As String, Cor As Drawing.Color)
+        Using Figura As New Drawing.Bitmap(60, 40)
+            Using Pincel = Drawing.Graphics.FromImage(Figura)
+                Pincel.Clear(Cor)
+            End Using
+            Figura.Save(Path.Combine(Pasta, Nome), Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+    End Sub
+
     Function Arquivos(Pasta As String) As String
         Dim Nomes = Directory.GetFiles(Pasta).Select(Function(p) Path.GetFileName(p)).Where(Function(n) Not n.EndsWith(".exe")).OrderBy(Function(n) n, StringComparer.Ordinal)
         Return String.Join(" ", Nomes)
