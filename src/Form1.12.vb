@@ -137,7 +137,9 @@ Partial Public Class Form1
 
     'marcada = Chartreuse, desmarcada = DodgerBlue; as do GroupBox7 também pintam o grupo
     Private Sub CheckBoxCor_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxCaractereCoringa2.CheckedChanged, CheckBoxCaractereCoringa3.CheckedChanged, CheckBoxCaractereCoringa4.CheckedChanged,
-            CheckBoxComparaImagens.CheckedChanged, CheckBoxEliminaRepetidas.CheckedChanged, CheckBoxRepeteAteZerar.CheckedChanged, CheckBoxSubs.CheckedChanged, CheckBoxEliminaPequenos.CheckedChanged
+            CheckBoxComparaImagens.CheckedChanged, CheckBoxEliminaRepetidas.CheckedChanged, CheckBoxRepeteAteZerar.CheckedChanged, CheckBoxSubs.CheckedChanged, CheckBoxEliminaPequenos.CheckedChanged,
+            CheckBoxMacroMinusculas.CheckedChanged, CheckBoxMudaTracosEspecial.CheckedChanged, CheckBoxMudaTracosInverso.CheckedChanged, CheckBoxLetraNumero.CheckedChanged,
+            CheckBoxConverteNumeros2.CheckedChanged, CheckBoxEliminaRepeticoes.CheckedChanged, CheckBoxLista.CheckedChanged, CheckBoxLimpezaDownloads.CheckedChanged
         Dim Caixa As CheckBox = sender
         Caixa.ForeColor = If(Caixa.Checked, Color.Chartreuse, Color.DodgerBlue)
         If Caixa.Parent Is GroupBox7 Then GroupBox7.ForeColor = Caixa.ForeColor
@@ -151,6 +153,38 @@ Partial Public Class Form1
 
     Private Sub CheckBoxMostra_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckBoxMostra.CheckedChanged
         Me.Size = If(CheckBoxMostra.Checked, New System.Drawing.Size(1128, 764), New System.Drawing.Size(874, 764))
+    End Sub
+
+    'apaga as imagens menores que TextBoxDimensao1 x TextBoxDimensao2, lidas de uma cópia temporária
+    Private Sub BWEliminaDimensoes_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWEliminaDimensoes.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWEliminaDimensoes_DoWork), sender, e) : Return
+        Dim Copia As String = DirDiretorio.FullName & "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
+        For Each Arquivo As FileInfo In DirDiretorio.GetFiles("*" & Extensao.ToString)
+            Application.DoEvents()
+            If interrompe Then interrompe = False : Exit For
+            Try
+                LabelNomeAntigo.Text = Arquivo.Name
+                My.Computer.FileSystem.CopyFile(Arquivo.FullName, Copia, True)
+                Dim Pequena As Boolean
+                Using Figura As Image = Image.FromFile(Copia)
+                    Pequena = Figura.Width < CInt(TextBoxDimensao1.Text) And Figura.Height < CInt(TextBoxDimensao2.Text)
+                End Using
+                If Pequena Then
+                    Arquivo.Delete()
+                    TotalRemovido += 1
+                    LabelTotalRemovido.Text = TotalRemovido.ToString
+                End If
+            Catch ex As Exception 'não é imagem
+            End Try
+        Next
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As System.EventArgs) Handles Button4.Click
+        If File.Exists(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt") Then RichTextBoxLista.Text = File.ReadAllText(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt")
+    End Sub
+
+    Private Sub Button6_Click(sender As Object, e As System.EventArgs) Handles Button6.Click
+        File.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt", RichTextBoxLista.Text)
     End Sub
 
 End Class

@@ -341,6 +341,7 @@ Partial Public Class Form1
 
         Dim RepeteTest As Integer
 
+        If RadioButtonAlteraCaixaSim.Checked Then MinusculasMaiusculas()
         ' Each pass runs the whole search. Another pass starts only when repeat is on and the pass
         ' left TotalRenomeado nonzero, so the loop ends once a pass renames nothing.
         Do 'rept

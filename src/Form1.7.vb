@@ -33,9 +33,9 @@ Partial Public Class Form1
             CheckBoxEliminaPequenos.ForeColor = Color.DodgerBlue
         End If
 
-        ' This is tested before the lowercase preset sets the radio button to True. So
-        ' MinusculasMaiusculas runs only if the user selected it, not because the preset below
-        ' selected it. Later blocks set it back to False.
+        ' This is tested before the lowercase preset sets the radio button to True. The preset
+        ' below changes the case through TurboFaseA, which runs MinusculasMaiusculas while the
+        ' option is selected. Later blocks set it back to False.
         If RadioButtonAlteraCaixaSim.Checked Then
             TextBoxExpressaoOriginal.Text = vbNullString
             TextBoxExpressaoSubstituta.Text = vbNullString
