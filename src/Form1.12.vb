@@ -187,4 +187,35 @@ Partial Public Class Form1
         File.WriteAllText(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt", RichTextBoxLista.Text)
     End Sub
 
+    Private Sub ButtonManterAntesDepois_Click(sender As Object, e As System.EventArgs) Handles ButtonManterAntesDepois.Click
+        If Not BackgroundWorkerAntesDepois.IsBusy Then BackgroundWorkerAntesDepois.RunWorkerAsync()
+    End Sub
+
+    'mantém o nome antes ou depois do primeiro separador
+    Private Sub BackgroundWorkerAntesDepois_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerAntesDepois.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BackgroundWorkerAntesDepois_DoWork), sender, e) : Return
+        If TextBoxAntesDepois.Text = "" Then Return
+        Dim Lista() As FileInfo = DirDiretorio.GetFiles("*" & TextBoxExtensao.Text)
+        ProgressBar1.Maximum = 100
+        For Indice As Integer = 0 To Lista.Length - 1
+            Application.DoEvents()
+            If interrompe Then interrompe = False : Exit For
+            ProgressBar1.Value = ((Indice + 1) * 100) / Lista.Length
+            LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+            LabelContagem.Text = (Indice + 1).ToString & " / " & Lista.Length.ToString
+            Dim Nome As String = Path.GetFileNameWithoutExtension(Lista(Indice).Name)
+            Dim Posicao As Integer = Nome.IndexOf(TextBoxAntesDepois.Text)
+            If Posicao >= 0 Then
+                Nome = If(RadioButtonAntes.Checked, Nome.Substring(0, Posicao), Nome.Substring(Posicao + TextBoxAntesDepois.Text.Length))
+                RenomeiaTexto(Lista(Indice).Extension, Nome & Lista(Indice).Extension, Lista(Indice).Name)
+            End If
+        Next
+        ProgressBar1.Value = 0
+        LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+    End Sub
+
+    Private Sub ButtonC4names_Click(sender As Object, e As System.EventArgs) Handles ButtonC4names.Click
+        If Not BWC4names.IsBusy Then BWC4names.RunWorkerAsync()
+    End Sub
+
 End Class
