@@ -218,4 +218,85 @@ Partial Public Class Form1
         If Not BWC4names.IsBusy Then BWC4names.RunWorkerAsync()
     End Sub
 
+    '---- Nomeia e Numera
+    Private Sub ButtonNomeiaRenumeraTeste_Click(sender As Object, e As System.EventArgs) Handles ButtonNomeiaRenumeraTeste.Click
+        Label5.Text = TextBoxNomeiaRenumeraNomeInicial.Text & TextBoxNomeiaRenumeraNumInicial.Text.PadLeft(CInt(TextBoxNomeiaRenumeraDigitos.Text), "0") & TextBoxNomeiaRenumeraExtensao.Text
+    End Sub
+
+    Private Sub ButtonNomeiaeNumera_Click(sender As Object, e As System.EventArgs) Handles ButtonNomeiaeNumera.Click
+        If Not BWNomeiaeNumera.IsBusy Then BWNomeiaeNumera.RunWorkerAsync()
+    End Sub
+
+    Private Sub BWNomeiaeNumera_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWNomeiaeNumera.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWNomeiaeNumera_DoWork), sender, e) : Return
+        Try
+            Dim Lista() As FileInfo = DirDiretorio.GetFiles("*" & TextBoxNomeiaRenumeraExtensao.Text)
+            Array.Sort(Lista, Function(A, B) String.Compare(A.Name, B.Name))
+            Dim Renomeados As Integer = 0
+            ProgressBar2.Maximum = 100
+            For Indice As Integer = 0 To Lista.Length - 1
+                Application.DoEvents()
+                If interrompe Then interrompe = False : Exit For
+                ProgressBar2.Value = ((Indice + 1) * 100) / Lista.Length
+                Dim Nome As String = TextBoxNomeiaRenumeraNomeInicial.Text & (CInt(TextBoxNomeiaRenumeraNumInicial.Text) + Indice).ToString.PadLeft(CInt(TextBoxNomeiaRenumeraDigitos.Text), "0") & Lista(Indice).Extension
+                LabelArquivoComRepeticao.Text = Lista(Indice).Name
+                LabelArquivoComRepeticaoNovoNome.Text = Nome
+                If File.Exists(DirDiretorio.FullName & Nome) Then
+                    Label52.Text = Lista(Indice).Name 'nome já existe: fica como está
+                Else
+                    My.Computer.FileSystem.RenameFile(Lista(Indice).FullName, Nome)
+                    Renomeados += 1
+                    LabelTotalRepetidosRenomeados.Text = Renomeados.ToString
+                End If
+            Next
+            ProgressBar2.Value = 0
+        Catch ex As Exception
+            RichTextBoxErros.Text += "ErroNN: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+        End Try
+    End Sub
+
+    Private Sub Button5_Click(sender As Object, e As System.EventArgs) Handles Button5.Click
+        TextBoxNomeiaRenumeraNomeInicial.Text = ""
+        Label5.Text = "..."
+        Label52.Text = "..."
+        LabelArquivoComRepeticao.Text = "..."
+        LabelArquivoComRepeticaoNovoNome.Text = "..."
+        LabelTotalRepetidosRenomeados.Text = "..."
+        ProgressBar2.Value = 0
+    End Sub
+
+    Private Sub Sair_Click(sender As Object, e As System.EventArgs) Handles Button3.Click, Button8.Click
+        Close()
+    End Sub
+
+    '---- Renomeia Filmes: "Filme (1972).mp4" ou "Filme 1972.mp4" > "1972 - Filme.mp4"
+    Private Sub ButtonRenomeiaFilmes_Click(sender As Object, e As System.EventArgs) Handles ButtonRenomeiaFilmes.Click
+        If Not BWRenomeiaFilmes.IsBusy Then BWRenomeiaFilmes.RunWorkerAsync()
+    End Sub
+
+    Private Sub BWRenomeiaFilmes_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BWRenomeiaFilmes.DoWork
+        If InvokeRequired Then Invoke(New System.ComponentModel.DoWorkEventHandler(AddressOf BWRenomeiaFilmes_DoWork), sender, e) : Return
+        Try
+            Dim Lista() As FileInfo = DirDiretorio.GetFiles("*" & TextBox9.Text)
+            ProgressBar3.Maximum = 100
+            For Indice As Integer = 0 To Lista.Length - 1
+                Application.DoEvents()
+                If interrompe Then interrompe = False : Exit For
+                ProgressBar3.Value = ((Indice + 1) * 100) / Lista.Length
+                Label12.Text = Lista(Indice).Name
+                Dim Nome As String = Path.GetFileNameWithoutExtension(Lista(Indice).Name)
+                For Ano As Integer = CInt(TextBox10.Text) To CInt(TextBox12.Text)
+                    Dim Marca As String = If(RadioButton3.Checked, " (" & Ano & ")", " " & Ano)
+                    If If(RadioButton3.Checked, Nome.Contains(Marca), Nome.EndsWith(Marca)) Then
+                        My.Computer.FileSystem.RenameFile(Lista(Indice).FullName, Ano & " - " & Nome.Replace(Marca, "") & Lista(Indice).Extension)
+                        Exit For
+                    End If
+                Next
+            Next
+            ProgressBar3.Value = 0
+        Catch ex As Exception
+            RichTextBoxErros.Text += "ErroRF: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+        End Try
+    End Sub
+
 End Class
