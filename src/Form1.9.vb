@@ -19,7 +19,7 @@ Partial Public Class Form1
                     If interrompe = True Then interrompe = False : Exit For
                     ProgressBar1.Maximum = 100
                     ' CInt rounds half to even. Item 25 of 200 gives 12.5, which shows as 12 %.
-                    ProgressBar1.Value = CInt(Indice * 100 / TotalNaPasta)
+                    ProgressBar1.Value = CInt(Indice * 100 / FileNameToExtension.Length)
                     ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
                     LabelPercentualBarra.Text = ProgressBar1.Value.ToString + " %"
                     LabelContagem.Text = Indice.ToString + " / " + TotalNaPasta.ToString

@@ -39,8 +39,14 @@ Public Class PredefinidasTestes
     End Sub
 
     <Fact>
-    Public Sub Repeticoes()
-        Assert.Equal("abcde.txt", Roda(Function(j) j.CheckBoxEliminaRepeticoes, "abcdeabcde.txt"))
+    Public Sub RepeticoesComOutrasExtensoesNaPasta()
+        Dim Pasta = PastaNova("abcdeabcde.txt", "z.doc")
+        Using Janela = Abre(Pasta)
+            Janela.TextBoxExtensao.Text = ".txt"
+            Janela.CheckBoxEliminaRepeticoes.Checked = True
+            Inicia(Janela)
+        End Using
+        Assert.Equal("abcde.txt z.doc", Arquivos(Pasta))
     End Sub
 
     <Fact>
