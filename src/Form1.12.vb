@@ -220,7 +220,11 @@ Partial Public Class Form1
 
     '---- Nomeia e Numera
     Private Sub ButtonNomeiaRenumeraTeste_Click(sender As Object, e As System.EventArgs) Handles ButtonNomeiaRenumeraTeste.Click
-        Label5.Text = TextBoxNomeiaRenumeraNomeInicial.Text & TextBoxNomeiaRenumeraNumInicial.Text.PadLeft(CInt(TextBoxNomeiaRenumeraDigitos.Text), "0") & TextBoxNomeiaRenumeraExtensao.Text
+        Try
+            Label5.Text = TextBoxNomeiaRenumeraNomeInicial.Text & TextBoxNomeiaRenumeraNumInicial.Text.PadLeft(CInt(TextBoxNomeiaRenumeraDigitos.Text), "0") & TextBoxNomeiaRenumeraExtensao.Text
+        Catch ex As Exception
+            RichTextBoxErros.Text += "ErroNN: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+        End Try
     End Sub
 
     Private Sub ButtonNomeiaeNumera_Click(sender As Object, e As System.EventArgs) Handles ButtonNomeiaeNumera.Click
@@ -288,7 +292,8 @@ Partial Public Class Form1
                 For Ano As Integer = CInt(TextBox10.Text) To CInt(TextBox12.Text)
                     Dim Marca As String = If(RadioButton3.Checked, " (" & Ano & ")", " " & Ano)
                     If If(RadioButton3.Checked, Nome.Contains(Marca), Nome.EndsWith(Marca)) Then
-                        My.Computer.FileSystem.RenameFile(Lista(Indice).FullName, Ano & " - " & Nome.Replace(Marca, "") & Lista(Indice).Extension)
+                        Dim NovoNome As String = Ano & " - " & Nome.Replace(Marca, "") & Lista(Indice).Extension
+                        If Not File.Exists(DirDiretorio.FullName & NovoNome) Then My.Computer.FileSystem.RenameFile(Lista(Indice).FullName, NovoNome) 'nome já existe: fica como está
                         Exit For
                     End If
                 Next

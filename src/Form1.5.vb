@@ -629,18 +629,18 @@ Partial Public Class Form1
                             line3 = Replace(line3, vbNewLine, "")
                             line3 = Replace(line3, vbCr, "")
                             ContaLista = 0
+                            Dim TotalLista As Integer = File.ReadAllLines(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt").Length
                             ProgressBar1.Value = 0
                             While Not line3 Is Nothing
                                 ContaLista += 1
                                 ProgressBar1.Maximum = 100
                                 ' "/" is floating division and the result is rounded into the
-                                ' Integer Value: 3 of 8 gives 37.5, stored as 38. Value must stay
-                                ' within 0 to 100. More lines than TotalNaPasta, or a TotalNaPasta
-                                ' of 0, throws here and ends the pass through the Catch.
-                                ProgressBar1.Value = ((ContaLista * 100) / TotalNaPasta)
+                                ' Integer Value: 3 of 8 gives 37.5, stored as 38. The bar is
+                                ' measured against the lines of _lista.txt, so it stays within 0 to 100.
+                                ProgressBar1.Value = ((ContaLista * 100) / TotalLista)
                                 ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
                                 LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
-                                LabelContagem.Text = ContaLista.ToString & " / " & TotalNaPasta.ToString
+                                LabelContagem.Text = ContaLista.ToString & " / " & TotalLista.ToString
                                 LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString
                                 ' The textbox ends up holding the last line read. A repeat pass
                                 ' reads it back at the top of the Do and uses it for the checkbox

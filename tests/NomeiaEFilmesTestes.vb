@@ -27,7 +27,7 @@ Public Class NomeiaEFilmesTestes
     End Sub
 
     Private Function Filmes(Exemplo1 As Boolean) As String
-        Dim Pasta = PastaNova("Filme (1999).mp4", "Outro 1999.mp4", "Velho (1850).mp4")
+        Dim Pasta = PastaNova("Filme (1999).mp4", "Outro 1999.mp4", "Velho (1850).mp4", "Dup (1980).mp4", "Dup 1980.mp4", "1980 - Dup.mp4")
         Using Janela = Abre(Pasta)
             Janela.Renomeia.SelectedTab = Janela.TabPage3
             Janela.TextBox9.Text = ".mp4"
@@ -35,14 +35,25 @@ Public Class NomeiaEFilmesTestes
             Janela.RadioButton4.Checked = Not Exemplo1
             Janela.ButtonRenomeiaFilmes.PerformClick()
             Espera(Janela)
+            Return Arquivos(Pasta) & " | " & Janela.RichTextBoxErros.Text
         End Using
-        Return Arquivos(Pasta)
     End Function
 
     <Fact>
     Public Sub RenomeiaFilmesPeloAno()
-        Assert.Equal("1999 - Filme.mp4 Outro 1999.mp4 Velho (1850).mp4", Filmes(True))
-        Assert.Equal("1999 - Outro.mp4 Filme (1999).mp4 Velho (1850).mp4", Filmes(False))
+        Assert.Equal("1980 - Dup.mp4 1999 - Filme.mp4 Dup (1980).mp4 Dup 1980.mp4 Outro 1999.mp4 Velho (1850).mp4 | ", Filmes(True))
+        Assert.Equal("1980 - Dup.mp4 1999 - Outro.mp4 Dup (1980).mp4 Dup 1980.mp4 Filme (1999).mp4 Velho (1850).mp4 | ", Filmes(False))
+    End Sub
+
+    <Fact>
+    Public Sub TesteComLetrasVaiParaErros()
+        Using Janela = Abre(PastaNova())
+            Janela.Renomeia.SelectedTab = Janela.TabPage2
+            Janela.TextBoxNomeiaRenumeraDigitos.Text = "ab"
+            Janela.ButtonNomeiaRenumeraTeste.PerformClick()
+            Assert.StartsWith("ErroNN: ", Janela.RichTextBoxErros.Text)
+            Assert.False(Janela.IsDisposed)
+        End Using
     End Sub
 
     <Fact>

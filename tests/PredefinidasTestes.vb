@@ -60,16 +60,19 @@ Public Class PredefinidasTestes
     <Fact>
     Public Sub ListaSalvaAbreERemoveOsTextos()
         Dim Pasta = PastaNova("foto-lixo.txt", "casa-velha.txt", "nada.txt")
+        Dim Lista As String = "-aaa" & vbLf & "-bbb" & vbLf & "-ccc" & vbLf & "-ddd" & vbLf & "-eee" & vbLf & "-lixo" & vbLf & "-velha"
         Using Janela = Abre(Pasta)
             Janela.Renomeia.SelectedTab = Janela.TabPage5
-            Janela.RichTextBoxLista.Text = "-lixo" & vbLf & "-velha"
+            Janela.RichTextBoxLista.Text = Lista
             Janela.Button6.PerformClick()
             Janela.RichTextBoxLista.Text = ""
             Janela.Button4.PerformClick()
-            Assert.Equal("-lixo" & vbLf & "-velha", Janela.RichTextBoxLista.Text)
+            Assert.Equal(Lista, Janela.RichTextBoxLista.Text)
             Janela.Renomeia.SelectedTab = Janela.TabPage1
             Janela.CheckBoxLista.Checked = True
             Inicia(Janela)
+            Assert.Equal("", Janela.RichTextBoxErros.Text)
+            Assert.True(Janela.ButtonIniciaAba1.Enabled)
         End Using
         Assert.Equal("_lista.txt casa.txt foto.txt nada.txt", Arquivos(Pasta))
     End Sub
