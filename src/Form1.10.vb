@@ -26,29 +26,34 @@ Partial Public Class Form1
                 While True
                     ArquivoTemp1 = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
                     ' The name carries only hour, minute and second, so while File.Exists reports
-                    ' it, this loop keeps regenerating it until the clock reaches a new second.
-                    While File.Exists(ArquivoTemp1)
+                    ' it in DirDiretorio, this loop keeps regenerating it until the clock reaches a
+                    ' new second.
+                    While File.Exists(DirDiretorio.FullName & ArquivoTemp1)
                         ArquivoTemp1 = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
                     End While
                     Try
                         ' Each input is copied to a time-stamped temporary, and only the copies
                         ' are loaded. Image.FromFile keeps its file locked while the Image lives,
                         ' so this leaves the originals free to be renamed, moved or deleted below.
-                        ' The outer loop has no attempt limit and repeats until a copy succeeds.
+                        ' A failed copy is logged and the pair is left as it is.
                         My.Computer.FileSystem.CopyFile(ArquivoOriginal, DirDiretorio.FullName & ArquivoTemp1.ToString(), True)
                         Exit While
                     Catch ex As Exception
+                        RichTextBoxErros.Text &= "Erro34: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                        Return False
                     End Try
                 End While
                 While True
                     ArquivoTemp2 = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
-                    While File.Exists(ArquivoTemp2)
+                    While File.Exists(DirDiretorio.FullName & ArquivoTemp2)
                         ArquivoTemp2 = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
                     End While
                     Try
                         My.Computer.FileSystem.CopyFile(ArquivoRepetido, DirDiretorio.FullName & ArquivoTemp2.ToString(), True)
                         Exit While
                     Catch ex As Exception
+                        RichTextBoxErros.Text &= "Erro34: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                        Return False
                     End Try
                 End While
                 LabelOriginal.Text = ArquivoOriginal.ToString()
@@ -149,10 +154,10 @@ Partial Public Class Form1
                             End If
                             Ratio = W / H
                         Else
-                            ' A copy under 5 bytes means its source is discarded: the source file
+                            ' A copy of 5 bytes or less means its source is discarded: the source file
                             ' is deleted and counted in TotalRemovido, and deletion errors are
                             ' ignored.
-                            If ArquivoTemp1Tamanho < 5 Then
+                            If ArquivoTemp1Tamanho <= 5 Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString())
                                     TotalRemovido += 1
@@ -162,7 +167,7 @@ Partial Public Class Form1
                                 End Try
                                 Prosseguir = False
                             End If
-                            If ArquivoTemp2Tamanho < 5 Then
+                            If ArquivoTemp2Tamanho <= 5 Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString())
                                     TotalRemovido += 1
@@ -228,12 +233,16 @@ Partial Public Class Form1
                         ' (for example 50,000 x 50,000) raises OverflowException, and that, like a
                         ' load failure, makes the method return False. For comparison, 1920 x 1080
                         ' gives 2,073,600.
-                        TotalPixelsOriginal = System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp1.ToString()).Width * System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp1.ToString()).Height
+                        Using Medida As Image = System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp1.ToString())
+                            TotalPixelsOriginal = Medida.Width * Medida.Height
+                        End Using
                     Catch ex As Exception
                         Return False
                     End Try
                     Try
-                        TotalPixelsRepetido = System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp2.ToString()).Width * System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp2.ToString()).Height
+                        Using Medida As Image = System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp2.ToString())
+                            TotalPixelsRepetido = Medida.Width * Medida.Height
+                        End Using
                     Catch ex As Exception
                         Return False
                     End Try
@@ -248,8 +257,12 @@ Partial Public Class Form1
                             ' always works on equal-sized bitmaps whatever the source dimensions.
                             ' After 8 failed attempts the error is logged and execution continues
                             ' with the images as they are.
-                            PictureBox2.Image = New System.Drawing.Bitmap(PictureBox2.Image, New System.Drawing.Size(W, H))
-                            PictureBox1.Image = New System.Drawing.Bitmap(PictureBox1.Image, New System.Drawing.Size(W, H))
+                            ' The replaced images are disposed, which also frees the temporary files.
+                            Dim Anterior2 As Image = PictureBox2.Image, Anterior1 As Image = PictureBox1.Image
+                            PictureBox2.Image = New System.Drawing.Bitmap(Anterior2, New System.Drawing.Size(W, H))
+                            Anterior2.Dispose()
+                            PictureBox1.Image = New System.Drawing.Bitmap(Anterior1, New System.Drawing.Size(W, H))
+                            Anterior1.Dispose()
                             ' The pause and DoEvents let the form process pending messages,
                             ' including repainting both boxes, before the comparison blocks the
                             ' thread.
@@ -272,6 +285,7 @@ Partial Public Class Form1
                         ' returns False.
                         Diff1(ConvertToARGB(PictureBox1.Image), ConvertToARGB(PictureBox2.Image))
                     Catch ex As Exception
+                        Me.Cursor = Cursors.Default
                         Return False
                     End Try
                     Me.Cursor = Cursors.Default
@@ -298,7 +312,7 @@ Partial Public Class Form1
                         ' Temp3 uses the same naming scheme as the other temporaries, so the name
                         ' only changes when the clock's second changes.
                         Dim ArquivoTemp3 = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
-                        While File.Exists(ArquivoTemp3)
+                        While File.Exists(DirDiretorio.FullName & ArquivoTemp3)
                             ArquivoTemp3 = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
                         End While
                         ' The file with more pixels keeps the original's name. Here the repeated
@@ -311,8 +325,9 @@ Partial Public Class Form1
                             If CheckBoxEliminaRepetidas.Checked Then
                                 ' The original is moved out of the way as Temp3 first, because
                                 ' RenameFile refuses a target that already exists; its name must
-                                ' be free before the repeated file can take it. This loop has no
-                                ' attempt limit and ends only when Temp3 appears in DirDiretorio.
+                                ' be free before the repeated file can take it. This loop ends when
+                                ' Temp3 appears in DirDiretorio; a failed rename is logged and both
+                                ' files are left as they are.
                                 While (File.Exists(DirDiretorio.FullName & ArquivoTemp3.ToString()) = False)
                                     Try
                                         My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString(), ArquivoTemp3.ToString())
@@ -321,6 +336,7 @@ Partial Public Class Form1
                                         End If
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro1: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        Return True
                                     End Try
                                 End While
                                 Try
@@ -328,12 +344,11 @@ Partial Public Class Form1
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro2: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                 End Try
-                                If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString()) = True Then
+                                If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp1 = ArquivoReplace.ToString()
                                         For Each elemento As Char In s
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp1 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -369,6 +384,7 @@ Partial Public Class Form1
                                     End If
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro5: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    Return True
                                 End Try
                             End While
                             Try
@@ -376,18 +392,16 @@ Partial Public Class Form1
                             Catch ex As Exception
                                 RichTextBoxErros.Text &= "Erro6: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                             End Try
-                            If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString()) = True Then
+                            If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                 Try
                                     ArquivoTemp1 = ArquivoReplace.ToString()
                                     ' Suffix search: for each element c, every ".jpg" in the name
                                     ' becomes c followed by ".jpg", stopping at the first
                                     ' candidate not present in "repetidos". If every candidate
                                     ' exists, the last one is kept. Setting interrompe stops the
-                                    ' search early, and it is cleared here, so one request stops
-                                    ' one search.
+                                    ' search early.
                                     For Each elemento As Char In s
                                         If interrompe = True Then
-                                            interrompe = False
                                             Exit For
                                         End If
                                         ArquivoTemp1 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -424,7 +438,6 @@ Partial Public Class Form1
                                         ArquivoTemp1 = ArquivoReplace.ToString()
                                         For Each elemento As Char In s
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp1 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -465,7 +478,6 @@ Partial Public Class Form1
                                     ArquivoTemp2 = ArquivoReplace.ToString()
                                     For Each elemento As Char In s
                                         If interrompe = True Then
-                                            interrompe = False
                                             Exit For
                                         End If
                                         ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -499,6 +511,7 @@ Partial Public Class Form1
                                             End If
                                         Catch ex As Exception
                                             RichTextBoxErros.Text &= "Erro15: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                            Return True
                                         End Try
                                     End While
                                     Try
@@ -506,12 +519,11 @@ Partial Public Class Form1
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro16: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                     End Try
-                                    If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString()) = True Then
+                                    If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                         Try
                                             ArquivoTemp1 = ArquivoReplace.ToString()
                                             For Each elemento As Char In s
                                                 If interrompe = True Then
-                                                    interrompe = False
                                                     Exit For
                                                 End If
                                                 ArquivoTemp1 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -548,6 +560,7 @@ Partial Public Class Form1
                                         End If
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro19: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        Return True
                                     End Try
                                 End While
                                 Try
@@ -555,12 +568,11 @@ Partial Public Class Form1
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro20: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                 End Try
-                                If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString()) = True Then
+                                If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp2 = ArquivoReplace.ToString()
                                         For Each elemento As Char In s
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -597,7 +609,6 @@ Partial Public Class Form1
                                         ArquivoTemp2 = ArquivoReplace.ToString()
                                         For Each elemento As Char In s
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -637,7 +648,6 @@ Partial Public Class Form1
                                     ArquivoTemp2 = ArquivoReplace.ToString()
                                     For Each elemento As Char In s
                                         If interrompe = True Then
-                                            interrompe = False
                                             Exit For
                                         End If
                                         ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", elemento.ToString() & ".jpg")
@@ -731,7 +741,6 @@ Partial Public Class Form1
                                         ArquivoTemp2 = ArquivoReplace.ToString()
                                         For Index = 1 To 1000
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")
@@ -770,7 +779,6 @@ Partial Public Class Form1
                                         ArquivoTemp2 = ArquivoReplace.ToString()
                                         For Index = 1 To 1000
                                             If interrompe = True Then
-                                                interrompe = False
                                                 Exit For
                                             End If
                                             ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")
@@ -793,7 +801,6 @@ Partial Public Class Form1
                                 ArquivoTemp2 = ArquivoReplace.ToString()
                                 For Index = 1 To 1000
                                     If interrompe = True Then
-                                        interrompe = False
                                         Exit For
                                     End If
                                     ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")

@@ -34,20 +34,21 @@ Partial Public Class Form1
 
                 Do
                     ' The name changes only once per second, so the inner loop spins until the
-                    ' clock ticks whenever a file with the current bare name exists.
+                    ' clock ticks whenever a file with the current name exists in DirDiretorio.
                     TempOriginal = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
-                    Do While System.IO.File.Exists(TempOriginal)
+                    Do While System.IO.File.Exists(DirDiretorio.FullName + TempOriginal)
                         TempOriginal = "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
                     Loop
                     Try
                         ' The images are loaded from these copies because Image.FromFile keeps its
                         ' file locked. Working from copies leaves the source files free to be
-                        ' renamed, moved or deleted further down. A failed copy is swallowed and
-                        ' retried with no limit, so this loop only ends once a copy succeeds.
+                        ' renamed, moved or deleted further down. A failed copy is logged and the
+                        ' pair is left as it is.
                         My.Computer.FileSystem.CopyFile(ArquivoOriginal, DirDiretorio.FullName + TempOriginal.ToString, True)
                         Exit Do
                     Catch ex As Exception
-
+                        RichTextBoxErros.Text &= "Erro34: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                        Return False
                     End Try
                 Loop
 
@@ -55,14 +56,15 @@ Partial Public Class Form1
                     ' Same scheme as the first copy, with its own prefix so the two copies never
                     ' share a name.
                     TempRepetido = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
-                    Do While System.IO.File.Exists(TempRepetido)
+                    Do While System.IO.File.Exists(DirDiretorio.FullName + TempRepetido)
                         TempRepetido = "Temp2-" & Format(Now, "HH-mm-ss") & ".jpg"
                     Loop
                     Try
                         My.Computer.FileSystem.CopyFile(ArquivoRepetido, DirDiretorio.FullName + TempRepetido.ToString, True)
                         Exit Do
                     Catch ex As Exception
-
+                        RichTextBoxErros.Text &= "Erro34: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                        Return False
                     End Try
                 Loop
 
@@ -185,7 +187,7 @@ Partial Public Class Form1
                         Else
                             ' An undersized file is treated as broken and its source is deleted.
                             ' The flags set here decide what happens to the other file below.
-                            If TempTam1 < 5 Then
+                            If TempTam1 <= 5 Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
                                     TotalRemovido += 1
@@ -195,7 +197,7 @@ Partial Public Class Form1
                                 End Try
                                 o3Compress1 = False
                             End If
-                            If TempTam2 < 5 Then
+                            If TempTam2 <= 5 Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
                                     TotalRemovido += 1
@@ -280,12 +282,16 @@ Partial Public Class Form1
                         ' keep-the-larger decision would have nothing to go on. The product is an
                         ' Integer, so an image above Integer.MaxValue pixels throws and the method
                         ' returns False.
-                        a = Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString).Width * Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString).Height
+                        Using Medida As Image = Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString)
+                            a = Medida.Width * Medida.Height
+                        End Using
                     Catch ex As Exception
                         Return False
                     End Try
                     Try
-                        b = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString).Width * Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString).Height
+                        Using Medida As Image = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString)
+                            b = Medida.Width * Medida.Height
+                        End Using
                     Catch ex As Exception
                         Return False
                     End Try
@@ -302,8 +308,12 @@ Partial Public Class Form1
                         Try
                             ' Both images are resampled to W×H so the pixel comparison works on
                             ' bitmaps of equal size, whatever the source dimensions.
-                            PictureBox2.Image = New Bitmap(PictureBox2.Image, New Size(W, H))
-                            PictureBox1.Image = New Bitmap(PictureBox1.Image, New Size(W, H))
+                            ' The replaced images are disposed, which also frees the temporary files.
+                            Dim Anterior2 As Image = PictureBox2.Image, Anterior1 As Image = PictureBox1.Image
+                            PictureBox2.Image = New Bitmap(Anterior2, New Size(W, H))
+                            Anterior2.Dispose()
+                            PictureBox1.Image = New Bitmap(Anterior1, New Size(W, H))
+                            Anterior1.Dispose()
                             ' The pause and DoEvents let the form repaint the scaled images before
                             ' the comparison starts.
                             Threading.Thread.Sleep(300)
@@ -327,6 +337,7 @@ Partial Public Class Form1
                         ' Any exception here ends the method with False.
                         Diff1((ConvertToARGB(CType(PictureBox1.Image, Bitmap))), (ConvertToARGB(CType(PictureBox2.Image, Bitmap))))
                     Catch
+                        Cursor = Cursors.Default
                         Return False
                     End Try
 
@@ -366,7 +377,7 @@ Partial Public Class Form1
                         ' This third name parks the original while its name is handed to the
                         ' repeat. It uses the same once-per-second wait as the copies.
                         TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
-                        Do While System.IO.File.Exists(TempTemp)
+                        Do While System.IO.File.Exists(DirDiretorio.FullName + TempTemp)
                             TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
                         Loop
 
@@ -379,8 +390,8 @@ Partial Public Class Form1
 
                             If CheckBoxEliminaRepetidas.Checked = True Then
 
-                                ' Retries without limit, logging each failure, until the renamed
-                                ' file appears in DirDiretorio.
+                                ' Loops until the renamed file appears in DirDiretorio; a failed
+                                ' rename is logged and both files are left as they are.
                                 Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
                                     Try
                                         My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
@@ -389,6 +400,7 @@ Partial Public Class Form1
                                         End If
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro1: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        Return True
                                     End Try
                                 Loop
                                 Try
@@ -400,14 +412,14 @@ Partial Public Class Form1
                                     RichTextBoxErros.Text &= "Erro2: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                 End Try
 
-                                If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString) Then
+                                If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & NomeTemp.ToString) Then
                                     Try
                                         Dim NomeTemp1 As String
                                         NomeTemp1 = NomeTemp.ToString
                                         Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
                                         For Each TempLetra In TempAlfabeto
-                                            If interrompe = True Then interrompe = False : Exit For
+                                            If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
                                         Next
@@ -441,6 +453,7 @@ Partial Public Class Form1
                                     End If
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro5: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                    Return True
                                 End Try
                             Loop
                             Try
@@ -459,10 +472,9 @@ Partial Public Class Form1
                                     ' in "repetidos"; with the character x, "a.jpg" becomes
                                     ' "ax.jpg". Replace is case-sensitive here, so only a
                                     ' lowercase ".jpg" gets the suffix. If interrompe is set, the
-                                    ' flag is cleared and the search stops with the candidate from
-                                    ' the previous pass.
+                                    ' search stops with the candidate from the previous pass.
                                     For Each TempLetra In TempAlfabeto
-                                        If interrompe = True Then interrompe = False : Exit For
+                                        If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
                                     Next
@@ -510,7 +522,7 @@ Partial Public Class Form1
                                         Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
                                         For Each TempLetra In TempAlfabeto
-                                            If interrompe = True Then interrompe = False : Exit For
+                                            If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                         Next
@@ -549,7 +561,7 @@ Partial Public Class Form1
                                     Dim TempAlfabeto As String = s
                                     Dim TempLetra As Char
                                     For Each TempLetra In TempAlfabeto
-                                        If interrompe = True Then interrompe = False : Exit For
+                                        If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                     Next
@@ -587,6 +599,7 @@ Partial Public Class Form1
                                             If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
                                         Catch ex As Exception
                                             RichTextBoxErros.Text &= "Erro15: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                            Return True
                                         End Try
                                     Loop
                                     Try
@@ -595,14 +608,14 @@ Partial Public Class Form1
                                         RichTextBoxErros.Text &= "Erro16: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                     End Try
 
-                                    If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoOriginal.ToString) Then
+                                    If System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" & NomeTemp.ToString) Then
                                         Try
                                             Dim NomeTemp1 As String
                                             NomeTemp1 = NomeTemp.ToString
                                             Dim TempAlfabeto As String = s
                                             Dim TempLetra As Char
                                             For Each TempLetra In TempAlfabeto
-                                                If interrompe = True Then interrompe = False : Exit For
+                                                If interrompe = True Then Exit For
                                                 NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                                 If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                             Next
@@ -636,6 +649,7 @@ Partial Public Class Form1
                                         If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro19: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+                                        Return True
                                     End Try
                                 Loop
                                 Try
@@ -650,7 +664,7 @@ Partial Public Class Form1
                                         Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
                                         For Each TempLetra In TempAlfabeto
-                                            If interrompe = True Then interrompe = False : Exit For
+                                            If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString) Then Exit For
                                         Next
@@ -693,7 +707,7 @@ Partial Public Class Form1
                                         Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
                                         For Each TempLetra In TempAlfabeto
-                                            If interrompe = True Then interrompe = False : Exit For
+                                            If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                         Next
@@ -733,7 +747,7 @@ Partial Public Class Form1
                                     Dim TempAlfabeto As String = s
                                     Dim TempLetra As Char
                                     For Each TempLetra In TempAlfabeto
-                                        If interrompe = True Then interrompe = False : Exit For
+                                        If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                     Next

@@ -161,7 +161,7 @@ Partial Public Class Form1
         Dim Copia As String = DirDiretorio.FullName & "Temp1-" & Format(Now, "HH-mm-ss") & ".jpg"
         For Each Arquivo As FileInfo In DirDiretorio.GetFiles("*" & Extensao.ToString)
             Application.DoEvents()
-            If interrompe Then interrompe = False : Exit For
+            If interrompe Then Exit For
             Try
                 LabelNomeAntigo.Text = Arquivo.Name
                 My.Computer.FileSystem.CopyFile(Arquivo.FullName, Copia, True)
@@ -188,6 +188,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonManterAntesDepois_Click(sender As Object, e As System.EventArgs) Handles ButtonManterAntesDepois.Click
+        interrompe = False
         If Not BackgroundWorkerAntesDepois.IsBusy Then BackgroundWorkerAntesDepois.RunWorkerAsync()
     End Sub
 
@@ -199,7 +200,7 @@ Partial Public Class Form1
         ProgressBar1.Maximum = 100
         For Indice As Integer = 0 To Lista.Length - 1
             Application.DoEvents()
-            If interrompe Then interrompe = False : Exit For
+            If interrompe Then Exit For
             ProgressBar1.Value = ((Indice + 1) * 100) / Lista.Length
             LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
             LabelContagem.Text = (Indice + 1).ToString & " / " & Lista.Length.ToString
@@ -215,6 +216,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonC4names_Click(sender As Object, e As System.EventArgs) Handles ButtonC4names.Click
+        interrompe = False
         If Not BWC4names.IsBusy Then BWC4names.RunWorkerAsync()
     End Sub
 
@@ -228,6 +230,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ButtonNomeiaeNumera_Click(sender As Object, e As System.EventArgs) Handles ButtonNomeiaeNumera.Click
+        interrompe = False
         If Not BWNomeiaeNumera.IsBusy Then BWNomeiaeNumera.RunWorkerAsync()
     End Sub
 
@@ -240,7 +243,7 @@ Partial Public Class Form1
             ProgressBar2.Maximum = 100
             For Indice As Integer = 0 To Lista.Length - 1
                 Application.DoEvents()
-                If interrompe Then interrompe = False : Exit For
+                If interrompe Then Exit For
                 ProgressBar2.Value = ((Indice + 1) * 100) / Lista.Length
                 Dim Nome As String = TextBoxNomeiaRenumeraNomeInicial.Text & (CInt(TextBoxNomeiaRenumeraNumInicial.Text) + Indice).ToString.PadLeft(CInt(TextBoxNomeiaRenumeraDigitos.Text), "0") & Lista(Indice).Extension
                 LabelArquivoComRepeticao.Text = Lista(Indice).Name
@@ -275,6 +278,7 @@ Partial Public Class Form1
 
     '---- Renomeia Filmes: "Filme (1972).mp4" ou "Filme 1972.mp4" > "1972 - Filme.mp4"
     Private Sub ButtonRenomeiaFilmes_Click(sender As Object, e As System.EventArgs) Handles ButtonRenomeiaFilmes.Click
+        interrompe = False
         If Not BWRenomeiaFilmes.IsBusy Then BWRenomeiaFilmes.RunWorkerAsync()
     End Sub
 
@@ -285,7 +289,7 @@ Partial Public Class Form1
             ProgressBar3.Maximum = 100
             For Indice As Integer = 0 To Lista.Length - 1
                 Application.DoEvents()
-                If interrompe Then interrompe = False : Exit For
+                If interrompe Then Exit For
                 ProgressBar3.Value = ((Indice + 1) * 100) / Lista.Length
                 Label12.Text = Lista(Indice).Name
                 Dim Nome As String = Path.GetFileNameWithoutExtension(Lista(Indice).Name)

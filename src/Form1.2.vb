@@ -77,6 +77,7 @@ Partial Public Class Form1
         LabelTotalRenomeado.Text = 0
         LabelAndamentodasBuscas.Text = "..."
         Extensao = TextBoxExtensao.Text
+        interrompe = False 'um pedido de interrupção vale até o próximo início
 
         While True
             Try

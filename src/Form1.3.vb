@@ -23,10 +23,10 @@ Partial Public Class Form1
         End If
 
         ' The listing is updated before any file operation. It therefore shows the new name even
-        ' when the rename below is skipped or fails, or the file is removed as a repeat. Replace
-        ' swaps every occurrence of the old name, including inside longer names.
+        ' when the rename below is skipped or fails, or the file is removed as a repeat. Only the
+        ' whole name between its "~" marks is swapped, not text inside longer names.
         If RTBOfileAtivo = True Then
-            RTBOfile = Replace(RTBOfile, oFileInfoName.ToString, NovoNome.ToString)
+            RTBOfile = Replace(RTBOfile, "~" & oFileInfoName.ToString & "~", "~" & NovoNome.ToString & "~")
         End If
         Try
             ' Windows treats two names that differ only in case as the same file. So a case-only
@@ -90,7 +90,7 @@ Partial Public Class Form1
                                         TotalRemovido += 1
                                         LabelTotalRemovido.Text = TotalRemovido.ToString
                                     Catch ex As Exception
-
+                                        Throw
                                     End Try
                                     LabelNomeNovo.Text = NovoNome.ToString
                                     LabelTracinhos.Text = ">>>>> (sem comparação de imagens - elimina repetidas)"
@@ -103,10 +103,10 @@ Partial Public Class Form1
                                         ' source stays where it is.
                                         My.Computer.FileSystem.MoveFile(DirDiretorio.FullName & oFileInfoName, DirDiretorio.FullName & "repetidos\" & NovoNome.ToString)
                                     Catch ex As Exception
-
+                                        Throw
                                     End Try
-                                    ' This counter sits outside the Try, so it counts move
-                                    ' attempts, including any that threw above.
+                                    ' A failed move went to the outer Catch, so only moves are
+                                    ' counted.
                                     TotalMovido += 1
                                     LabelNomeNovo.Text = NovoNome.ToString
                                     LabelTracinhos.Text = ">>>>> (sem comparação de imagens - move repetidas)"
@@ -123,7 +123,7 @@ Partial Public Class Form1
                                     TotalRemovido += 1
                                     LabelTotalRemovido.Text = TotalRemovido.ToString
                                 Catch ex As Exception
-
+                                    Throw
                                 End Try
                             Else
                                 Try
@@ -132,12 +132,13 @@ Partial Public Class Form1
                                     If System.IO.Directory.Exists(DirDiretorio.FullName & "repetidos\") = False Then
                                         My.Computer.FileSystem.CreateDirectory(DirDiretorio.FullName & "repetidos")
                                     End If
-                                    ' Moves in this branch are not added to TotalMovido or its
-                                    ' label. As above, an existing name in "repetidos" makes
-                                    ' MoveFile throw and the source stays put.
+                                    ' As above, an existing name in "repetidos" makes MoveFile
+                                    ' throw and the source stays put.
                                     My.Computer.FileSystem.MoveFile(DirDiretorio.FullName & oFileInfoName, DirDiretorio.FullName & "repetidos\" & NovoNome.ToString)
+                                    TotalMovido += 1
+                                    LabelTotalMovidoParaRepetidos.Text = TotalMovido.ToString
                                 Catch ex As Exception
-
+                                    Throw
                                 End Try
                                 LabelNomeNovo.Text = NovoNome.ToString
                                 LabelTracinhos.Text = ">>>>> (não é imagem - move repetidas)"
@@ -528,7 +529,7 @@ Partial Public Class Form1
                                             ' counter below still adds one.
                                             My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                                         Catch ex As Exception
-
+                                            Throw
                                         End Try
 
                                     End If
@@ -543,7 +544,7 @@ Partial Public Class Form1
                                         ' given.
                                         My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                                     Catch ex As Exception
-
+                                        Throw
                                     End Try
                                     Exit Do
                                 End If
@@ -724,7 +725,7 @@ Partial Public Class Form1
                                         Try
                                             My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                                         Catch ex As Exception
-
+                                            Throw
                                         End Try
                                     End If
                                 ElseIf BUSCARRENAME = 1000 Then
@@ -737,7 +738,7 @@ Partial Public Class Form1
                                         ' search: the file gets NovoNome unchanged.
                                         My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                                     Catch ex As Exception
-
+                                        Throw
                                     End Try
                                     Exit Do
                                 End If
@@ -753,7 +754,7 @@ Partial Public Class Form1
                             Try
                                 My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                             Catch ex As Exception
-
+                                Throw
                             End Try
                         End If
                     Else
@@ -762,18 +763,18 @@ Partial Public Class Form1
                         LabelTracinhos.Text = ">>>>> (novo nome inédito)"
                         LabelNomeAntigo.Text = oFileInfoName.ToString
                         Try
-                            ' The second argument is a bare name. A failure here is swallowed and
-                            ' still counted below.
+                            ' The second argument is a bare name. A failure goes to the outer Catch,
+                            ' so it is logged and not counted below.
                             My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                         Catch ex As Exception
-
+                            Throw
                         End Try
                     End If
                 End If
             End If
             ' This is reached after every branch above unless an exception escapes to the outer
-            ' Catch. Deletions, moves, comparisons with no action, unchanged syncs and swallowed
-            ' rename failures each count one.
+            ' Catch. Deletions, moves, comparisons with no action and unchanged syncs each count
+            ' one; failed renames, deletions and moves go to the outer Catch and do not.
             TotalRenomeado += 1
             LabelTotalRenomeado.Text = TotalRenomeado.ToString
             ' The per-file labels are reset here, so the texts set above only last while this

@@ -43,13 +43,11 @@ Partial Public Class Form1
                         For i As Integer = 0 To oFileInfoCollection.Length - 1
                             oFileInfo = oFileInfoCollection.GetValue(i)
 
-                            ' The flag is cleared when it is honored, so one stop request ends
-                            ' only the loop that sees it first. The loops in TurboFaseB1 then read
-                            ' False and carry on.
+                            ' The flag stays set until the next start, so the loops in
+                            ' TurboFaseB1 and the callers stop as well.
                             Application.DoEvents()
                             If interrompe Then
 
-                                interrompe = False
                                 Exit For
                             End If
                             ProgressBar1.Maximum = 100
@@ -225,7 +223,6 @@ Salta:
                 Application.DoEvents()
                 If interrompe Then
 
-                    interrompe = False
                     Exit For
                 End If
 
@@ -325,9 +322,9 @@ Salta:
                         LabelNomeNovo.Text = NovoNome.ToString
                         LabelTracinhos.Text = ">>>>"
                         If (NovoNome.ToString <> ArquivosChecados8m44.ToString) Then
-                            ' The last four characters are passed as the extension: "a.txt" gives
-                            ' ".txt", but "b.jpeg" gives "jpeg".
-                            RenomeiaTexto(CStr(Mid(ArquivosChecados8m44, ArquivosChecados8m44.Length - 3, 4)).ToString, CStr(NovoNome.ToString), CStr(ArquivosChecados8m44.ToString))
+                            ' The extension is passed with its dot, as in the folder-listing path:
+                            ' "a.txt" gives ".txt" and "b.jpeg" gives ".jpeg".
+                            RenomeiaTexto(CStr(Path.GetExtension(ArquivosChecados8m44)).ToString, CStr(NovoNome.ToString), CStr(ArquivosChecados8m44.ToString))
                         Else
                             LabelTracinhos.Text = ">>>>> (nada a renomear)"
                         End If
@@ -379,7 +376,6 @@ Salta2:
                 For i As Integer = 0 To oFileInfoCollection.Length - 1
                     oFileInfo = oFileInfoCollection.GetValue(i)
                     If interrompe Then
-                        interrompe = False
                         Exit For
                     End If
                     ProgressBar1.Maximum = 100
@@ -520,25 +516,23 @@ Salta:
 
             ' The KX argument is replaced by the digit count typed in the box.
             KX = CInt(TextBoxLoopDigitos1Original.Text)
-            ' A count of 0 tries every width from 1 up to the substitute's width. Width 1 always
-            ' runs up to 9; wider widths run from Inicio to Fim. With Inicio 1, Fim 20 and width
+            ' A count of 0 tries every width from 1 up to the substitute's width. Width 1 runs at
+            ' most up to 9; wider widths run from Inicio to Fim. With Inicio 1, Fim 20 and width
             ' 2, the numbers are "1".."9", then "01".."20".
             If CInt(TextBoxLoopDigitos1Original.Text) = 0 Then
                 For KX = 1 To CInt(TextBoxLoopDigitos1Substituto.Text)
                     Application.DoEvents()
                     If interrompe Then
-                        interrompe = False
                         Exit For
                     End If
                     If KX = 1 Then
-                        Fim1 = 9
+                        Fim1 = Math.Min(9, CInt(TextBoxLoopFim1.Text))
                     Else
                         Fim1 = CInt(TextBoxLoopFim1.Text)
                     End If
                     For K = CInt(TextBoxLoopInicio1.Text) To Fim1
                         Application.DoEvents()
                         If interrompe Then
-                            interrompe = False
                             Exit For
                         End If
                         ' Without "$" in the expression, the loop still runs but does nothing.
@@ -579,14 +573,13 @@ Salta:
             Else
                 ' With a fixed width, width 1 still caps the range at 9.
                 If KX = 1 Then
-                    Fim1 = 9
+                    Fim1 = Math.Min(9, CInt(TextBoxLoopFim1.Text))
                 Else
                     Fim1 = CInt(TextBoxLoopFim1.Text)
                 End If
                 For K = CInt(TextBoxLoopInicio1.Text) To Fim1
                     Application.DoEvents()
                     If interrompe Then
-                        interrompe = False
                         Exit For
                     End If
                     If ExpressaoOriginal.ToString.Contains("$") Then

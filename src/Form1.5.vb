@@ -36,19 +36,17 @@ Partial Public Class Form1
                 ' so those names are checked twice.
                 For LX = 1 To TextBoxLoopDigitos2Substituto.Text
 
-                    ' The flag is cleared as it is read, so one stop request ends only the loop
-                    ' that sees it first. The enclosing width loop and the caller still see False
-                    ' and go on.
+                    ' The flag stays set until the next start, so the enclosing width loop and
+                    ' the caller stop as well.
                     Application.DoEvents()
                     If interrompe = True Then 'stop
-                        interrompe = False
                         Exit For
                     End If
 
                     ' PadLeft never trims, so at width 1 any number from 10 up would already have
                     ' two digits. NX is set again for every width so the cap at 9 does not carry
                     ' into wider ones.
-                    If LX = 1 Then NX = 9 Else NX = TextBoxLoopFim2.Text 'limita a pesquisa de digitos em 9
+                    If LX = 1 Then NX = Math.Min(9, CInt(TextBoxLoopFim2.Text)) Else NX = TextBoxLoopFim2.Text 'limita a pesquisa de digitos em 9
 
                     ' The start field is converted once on entry. A start above NX runs the loop
                     ' zero times.
@@ -56,7 +54,6 @@ Partial Public Class Form1
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
-                            interrompe = False
                             Exit For
                         End If
 
@@ -108,13 +105,12 @@ Partial Public Class Form1
 
                 ' Here LX is the fixed width from the digit field, so the cap at 9 applies only
                 ' when that field is 1.
-                If LX = 1 Then NX = 9 Else NX = TextBoxLoopFim2.Text 'limita a pesquisa de digitos em 9
+                If LX = 1 Then NX = Math.Min(9, CInt(TextBoxLoopFim2.Text)) Else NX = TextBoxLoopFim2.Text 'limita a pesquisa de digitos em 9
 
                 For L = TextBoxLoopInicio2.Text To NX
 
                     Application.DoEvents()
                     If interrompe = True Then 'stop
-                        interrompe = False
                         Exit For
                     End If
 
@@ -191,19 +187,21 @@ Partial Public Class Form1
                 ' in TurboFaseB2.
                 For MX = 1 To TextBoxLoopDigitos3Substituto.Text
 
-                    ' In this branch the stop flag is checked only once per width, so a stop
-                    ' request takes effect after the current M range finishes.
                     Application.DoEvents()
                     If interrompe = True Then 'stop
-                        interrompe = False
                         Exit For
                     End If
 
                     ' At width 1 the range is capped at 9 because PadLeft does not trim, and 10
                     ' and up would have two digits.
-                    If MX = 1 Then NX = 9 Else NX = TextBoxLoopFim3.Text 'limita a pesquisa de digitos em 9
+                    If MX = 1 Then NX = Math.Min(9, CInt(TextBoxLoopFim3.Text)) Else NX = TextBoxLoopFim3.Text 'limita a pesquisa de digitos em 9
 
                     For M = TextBoxLoopInicio3.Text To NX
+
+                        Application.DoEvents()
+                        If interrompe = True Then 'stop
+                            Exit For
+                        End If
 
                         If ExpressaoOriginal.ToString.Contains("%") Then
                             ' Start position 1 with no count replaces every '%' with the same
@@ -264,13 +262,12 @@ Partial Public Class Form1
 
                 ' MX is the fixed width from the field, so the cap at 9 applies only when the
                 ' field is 1.
-                If MX = 1 Then NX = 9 Else NX = TextBoxLoopFim3.Text 'limita a pesquisa de digitos em 9
+                If MX = 1 Then NX = Math.Min(9, CInt(TextBoxLoopFim3.Text)) Else NX = TextBoxLoopFim3.Text 'limita a pesquisa de digitos em 9
 
                 For M = TextBoxLoopInicio3.Text To NX
 
                     Application.DoEvents()
                     If interrompe = True Then 'stop
-                        interrompe = False
                         Exit For
                     End If
 
@@ -355,8 +352,7 @@ Partial Public Class Form1
                 'Desabilita a gui
                 ButtonIniciaAba1.Enabled = False
                 ' The loops read these fields again while running. They stay disabled until the
-                ' re-enable block below. An exception skips that block, leaving them disabled and
-                ' the button red.
+                ' re-enable block in the Finally below, which also runs after an exception.
                 ButtonManterAntesDepois.Enabled = False
                 ButtonIniciaAba1.ForeColor = Color.White
                 ButtonIniciaAba1.BackColor = Color.Red
@@ -443,7 +439,6 @@ Partial Public Class Form1
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
-                            interrompe = False
                             Exit For
                         End If
 
@@ -483,7 +478,6 @@ Partial Public Class Form1
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
-                            interrompe = False
                             Exit For
                         End If
 
@@ -521,7 +515,6 @@ Partial Public Class Form1
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
-                            interrompe = False
                             Exit For
                         End If
 
@@ -559,7 +552,6 @@ Partial Public Class Form1
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
-                            interrompe = False
                             Exit For
                         End If
 
@@ -622,44 +614,45 @@ Partial Public Class Form1
                             Dim line3 As String
                             line3 = " "
                             reader3 = New StreamReader(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt")
-                            ' ReadLine already drops line endings. Replace returns Nothing for an
-                            ' empty string, so the first blank line in the file ends the While
-                            ' just as the end of the file would.
-                            line3 = reader3.ReadLine()
-                            line3 = Replace(line3, vbNewLine, "")
-                            line3 = Replace(line3, vbCr, "")
-                            ContaLista = 0
-                            Dim TotalLista As Integer = File.ReadAllLines(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt").Length
-                            ProgressBar1.Value = 0
-                            While Not line3 Is Nothing
-                                ContaLista += 1
-                                ProgressBar1.Maximum = 100
-                                ' "/" is floating division and the result is rounded into the
-                                ' Integer Value: 3 of 8 gives 37.5, stored as 38. The bar is
-                                ' measured against the lines of _lista.txt, so it stays within 0 to 100.
-                                ProgressBar1.Value = ((ContaLista * 100) / TotalLista)
-                                ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
-                                LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
-                                LabelContagem.Text = ContaLista.ToString & " / " & TotalLista.ToString
-                                LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString
-                                ' The textbox ends up holding the last line read. A repeat pass
-                                ' reads it back at the top of the Do and uses it for the checkbox
-                                ' tests.
-                                TextBoxExpressaoOriginal.Text = line3.ToString
-                                If RTBOfile.ToString.Contains(line3.ToString) Or Not RTBOfileAtivo Then
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... existe."
-                                    RodaNovaExpressaoOriginal(line3.ToString, "1", 10000, 10000, 10000)
-                                Else
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... não existe."
-                                End If
-                                LabelAndamentodasBuscas.Text = "..."
-                                line3 = reader3.ReadLine()
+                            Using reader3
+                                ' ReadLine already drops line endings. Replace returns Nothing for an
+                                ' empty string, so blank lines are read past here; otherwise the first
+                                ' one would end the While just as the end of the file does.
+                                Do : line3 = reader3.ReadLine() : Loop While line3 = "" And Not reader3.EndOfStream
                                 line3 = Replace(line3, vbNewLine, "")
                                 line3 = Replace(line3, vbCr, "")
-                            End While
-                            ProgressBar1.Value = 0
-                            LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
-                            reader3.Close()
+                                ContaLista = 0
+                                Dim TotalLista As Integer = File.ReadAllLines(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt").Count(Function(Linha) Linha <> "")
+                                ProgressBar1.Value = 0
+                                While Not line3 Is Nothing
+                                    ContaLista += 1
+                                    ProgressBar1.Maximum = 100
+                                    ' "/" is floating division and the result is rounded into the
+                                    ' Integer Value: 3 of 8 gives 37.5, stored as 38. The bar is
+                                    ' measured against the non-blank lines of _lista.txt, so it stays within 0 to 100.
+                                    ProgressBar1.Value = ((ContaLista * 100) / TotalLista)
+                                    ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
+                                    LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+                                    LabelContagem.Text = ContaLista.ToString & " / " & TotalLista.ToString
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString
+                                    ' The textbox ends up holding the last line read. A repeat pass
+                                    ' reads it back at the top of the Do and uses it for the checkbox
+                                    ' tests.
+                                    TextBoxExpressaoOriginal.Text = line3.ToString
+                                    If RTBOfile.ToString.Contains(line3.ToString) Or Not RTBOfileAtivo Then
+                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... existe."
+                                        RodaNovaExpressaoOriginal(line3.ToString, "1", 10000, 10000, 10000)
+                                    Else
+                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... não existe."
+                                    End If
+                                    LabelAndamentodasBuscas.Text = "..."
+                                    Do : line3 = reader3.ReadLine() : Loop While line3 = "" And Not reader3.EndOfStream
+                                    line3 = Replace(line3, vbNewLine, "")
+                                    line3 = Replace(line3, vbCr, "")
+                                End While
+                                ProgressBar1.Value = 0
+                                LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+                            End Using
                             line3 = Nothing
                         End If
 
@@ -682,6 +675,11 @@ Partial Public Class Form1
 
                 End If
 
+            Catch ex As Exception
+                ' Errors are appended, never cleared here, and the Do still reaches the repeat
+                ' test.
+                RichTextBoxErros.Text += "ErroFA: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+            Finally
                 LabelFase.Text = "1.17"
 
                 'Habilita a gui
@@ -718,10 +716,6 @@ Partial Public Class Form1
                 ' Shown here before the repeat test below zeroes the counter.
                 LabelTotalRenomeado.Text = TotalRenomeado.ToString
 
-            Catch ex As Exception
-                ' Errors are appended, never cleared here, and the Do still reaches the repeat
-                ' test.
-                RichTextBoxErros.Text += "ErroFA: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
             End Try
 
             ' Whatever was counted before an exception still counts toward repeating. Chartreuse
@@ -737,10 +731,9 @@ Partial Public Class Form1
 
         Loop 'repf
 
-        ' After the last pass the label is overwritten with 0, replacing the total shown inside
-        ' the loop.
+        ' After the last pass the counter is zeroed; the label keeps the total shown inside the
+        ' loop.
         TotalRenomeado = 0
-        LabelTotalRenomeado.Text = TotalRenomeado.ToString
 
 
     End Sub

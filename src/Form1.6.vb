@@ -13,8 +13,8 @@ Partial Public Class Form1
         ' A three-letter pattern such as "*.flv" also matches longer extensions that start with
         ' ".flv".
         oFileInfoCollection = DirDiretorio.GetFiles("*.flv")
-        ' Any exception not caught inside the loop ends the run silently and leaves the progress
-        ' bar where it stopped.
+        ' Any exception not caught inside the loop ends the run; it is logged and the progress bar
+        ' is reset.
         Try
 
             ProgressBar1.Value = 0
@@ -23,8 +23,6 @@ Partial Public Class Form1
                 ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                 Application.DoEvents()
                 If interrompe Then
-                    ' Cleared so the next batch does not stop at once.
-                    interrompe = False
                     Exit For
                 End If
 
@@ -53,9 +51,9 @@ Partial Public Class Form1
                     f = fso.GetFile(PathProtecaoLog)
 
                     ExtensaoArquivo = ".flv"
-                    ' Binary compare is case-sensitive and removes every ".flv" in the name, not
-                    ' just the ending, e.g. "show.flv" becomes "show".
-                    NovoNome = Replace(oFileInfo.Name.ToString, ExtensaoArquivo, "", , , vbBinaryCompare)
+                    ' Text compare ignores case, as the "*.flv" listing does, and removes every
+                    ' ".flv" in the name, not just the ending, e.g. "show.FLV" becomes "show".
+                    NovoNome = Replace(oFileInfo.Name.ToString, ExtensaoArquivo, "", , , vbTextCompare)
 
                     Dim SomaEspaco As Integer = 0
                     ' This equals the name on disk only when ".flv" appears once, at the end.
@@ -70,7 +68,7 @@ Partial Public Class Form1
 
                     ' Runs from 0 to the number in TextBox8 inclusive, turning each " - N-" into
                     ' "-". With 5, " - 3-" collapses but " - 12-" stays. Text that is not a number
-                    ' throws here, and the outer Catch ends the whole batch without a message.
+                    ' throws here, and the outer Catch ends the whole batch and logs the error.
                     For SomaEspaco = 0 To CInt(TextBox8.Text)
 
                         NovoNomeWithSuffix = Replace(NovoNomeWithSuffix.ToString, " - " + SomaEspaco.ToString + "-", "-", , , vbBinaryCompare)
@@ -93,7 +91,8 @@ Partial Public Class Form1
             ProgressBar1.Value = 0
 
         Catch ex As Exception
-
+            RichTextBoxErros.Text += "ErroC4: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+            ProgressBar1.Value = 0
         End Try
 
     End Sub
@@ -288,8 +287,8 @@ Partial Public Class Form1
 
         If CheckBoxSubs.Checked = True Then
 
-            ' Any exception ends the whole subfolder run with no message and skips the reset after
-            ' the loop, leaving DirDiretorio on the failing subfolder.
+            ' Any exception ends the whole subfolder run; it is logged, and the Finally still points
+            ' DirDiretorio back at the chosen folder.
             Try
 
                 Dim ArrayListX As New ArrayList
@@ -302,7 +301,6 @@ Partial Public Class Form1
 
                     ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                     If interrompe Then
-                        interrompe = False
                         Exit For
                     End If
 
@@ -354,10 +352,8 @@ Partial Public Class Form1
 
                                     ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                                     If interrompe Then
-                                        ' Stopping here only cuts the listing short and clears the
-                                        ' flag. The folder loop goes on, and MacrosIndividuais
-                                        ' still runs after the partial listing.
-                                        interrompe = False
+                                        ' The flag stays set, so MacrosIndividuais renames nothing
+                                        ' and the folder loop ends at its next check.
                                         Exit For
                                     End If
 
@@ -404,14 +400,14 @@ Partial Public Class Form1
 PulaPasta:
                 Next
 
-                ' Reached when the loop ends or is stopped; points both directories back at the
-                ' chosen folder so the next run starts from there.
+            Catch ex As Exception
+                RichTextBoxErros.Text += "ErroSP: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
+            Finally
+                ' Reached when the loop ends, is stopped or fails; points both directories back at
+                ' the chosen folder so the next run starts from there.
                 Label44.Text = DirDiretorioSubsRaiz.ToString
                 Me.DirDiretorio = New System.IO.DirectoryInfo(Label44.Text)
                 Me.DirDiretorioSubsRaiz = New System.IO.DirectoryInfo(Label44.Text)
-
-            Catch ex As Exception
-
             End Try
 
 
@@ -444,9 +440,7 @@ PulaPasta:
 
                             ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                             If interrompe Then
-                                ' Stopping here only cuts the listing short and clears the flag.
-                                ' MacrosIndividuais still runs after the partial listing.
-                                interrompe = False
+                                ' The flag stays set, so MacrosIndividuais renames nothing.
                                 Exit For
                             End If
 

@@ -550,12 +550,10 @@ Partial Public Class Form1
             'REMOVE CARACTERES ACENTUADOS
             LabelL7.ForeColor = Color.Chartreuse
 
-            ' interrompe is cleared as soon as it is seen, so a stop request ends only this run
-            ' and not the next one. In this method the flag is checked only here: the passes
-            ' before and after the accent loop run to the end regardless.
+            ' interrompe stays set until the next start, so the loops of the later passes stop
+            ' too. In this method the flag is checked only here.
             For Each Letra As Char In u 'A-Z
                 If interrompe = True Then
-                    interrompe = False
                     Exit For
                 End If
                 ' Only lowercase accented letters are mapped. This relies on the lowercase pass

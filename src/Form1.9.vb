@@ -13,10 +13,9 @@ Partial Public Class Form1
             If FileNameToExtension.Length >= 1 Then
                 ProgressBar1.Value = 0
                 For Indice As Integer = 0 To FileNameToExtension.Length - 1
-                    ' The flag is cleared as the loop exits, so the next run starts without a
-                    ' pending stop.
+                    ' The flag is cleared when a run starts, not here, so the run stops as a whole.
                     Application.DoEvents()
-                    If interrompe = True Then interrompe = False : Exit For
+                    If interrompe = True Then Exit For
                     ProgressBar1.Maximum = 100
                     ' CInt rounds half to even. Item 25 of 200 gives 12.5, which shows as 12 %.
                     ProgressBar1.Value = CInt(Indice * 100 / FileNameToExtension.Length)
@@ -35,10 +34,10 @@ Partial Public Class Form1
                             ' to 10.
                             For i As Integer = 1 To FileNameToString.Name.Length - 10 'deslocamento 5 letras
                                 Application.DoEvents()
-                                If interrompe = True Then interrompe = False : Exit For
+                                If interrompe = True Then Exit For
                                 For j As Integer = 4 To FileNameToString.Name.Length
                                     Application.DoEvents()
-                                    If interrompe = True Then interrompe = False : Exit For
+                                    If interrompe = True Then Exit For
                                     If i < FileNameToString.Name.Length - 5 Then '' se não é o úlltimo
                                         ' Mid takes j + 1 characters from position i, so a segment
                                         ' is at least 5 characters long, and Mid truncates at the
@@ -57,10 +56,10 @@ Partial Public Class Form1
                                             LabelArquivoComRepeticaoNovoNome.Text = newvalue.ToString
                                             TotalRepetidosRenomeado += 1
                                             LabelTotalRepetidosRenomeados.Text = TotalRepetidosRenomeado.ToString
-                                            ' The loops keep going after a match and still test
-                                            ' the original name. One file can reach this call and
-                                            ' add to the count once for every matching segment.
+                                            ' Exit Try leaves both loops once the file is renamed,
+                                            ' so its old name is not tested or counted again.
                                             RenomeiaTexto(FileNameToString.Extension.ToString, newvalue.ToString, FileNameToString.Name.ToString)
+                                            Exit Try
                                         ElseIf FileNameToString.Name.ToString.ToLower.Contains(substring.ToString.ToLower & "-" & substring.ToString.ToLower) Then
                                             newvalue = Replace(FileNameToString.Name.ToString.ToLower, substring.ToString.ToLower & "-" & substring.ToString.ToLower, substring.ToString.ToLower)
                                             LabelArquivoComRepeticao.Text = FileNameToString.Name.ToString
@@ -68,11 +67,13 @@ Partial Public Class Form1
                                             TotalRepetidosRenomeado += 1
                                             LabelTotalRepetidosRenomeados.Text = TotalRepetidosRenomeado.ToString
                                             RenomeiaTexto(FileNameToString.Extension.ToString, newvalue.ToString, FileNameToString.Name.ToString)
+                                            Exit Try
                                         End If
                                     End If
                                 Next
                             Next
                         Catch ex As Exception
+                            RichTextBoxErros.Text += "ErroCR: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                         End Try
                     End If
                 Next
@@ -88,7 +89,7 @@ Partial Public Class Form1
             LabelAndamentodasBuscas.Text = "..."
 
         Catch ex As Exception
-
+            RichTextBoxErros.Text += "ErroCR: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
         End Try
 
     End Sub
@@ -107,12 +108,13 @@ Partial Public Class Form1
     ''' equal the size of both images.
     ''' </summary>
     Private Function Diff1(ByVal imgx As Bitmap, ByVal imgY As Bitmap) As Image
+        Dim bmdSource, bmdModify As Imaging.BitmapData
         Try
             If imgx.Size <> imgY.Size Then
                 Return imgY
             End If
-            Dim bmdSource = imgx.LockBits(New Rectangle(0, 0, W, H), System.Drawing.Imaging.ImageLockMode.ReadWrite, imgx.PixelFormat)
-            Dim bmdModify = imgY.LockBits(New Rectangle(0, 0, W, H), System.Drawing.Imaging.ImageLockMode.ReadWrite, imgx.PixelFormat)
+            bmdSource = imgx.LockBits(New Rectangle(0, 0, W, H), System.Drawing.Imaging.ImageLockMode.ReadWrite, imgx.PixelFormat)
+            bmdModify = imgY.LockBits(New Rectangle(0, 0, W, H), System.Drawing.Imaging.ImageLockMode.ReadWrite, imgx.PixelFormat)
             Dim bmpSourcePW = bmdSource.Scan0
             Dim bmpmodifyPW = bmdModify.Scan0
             Dim i As Integer
@@ -135,8 +137,8 @@ Partial Public Class Form1
             ContagemC = 0
             ' The offsets assume 4 bytes per pixel in blue, green, red, alpha order. A step of 4
             ' visits every pixel and 8 visits every other one. A step that is not a multiple of 4
-            ' mixes up the channels.
-            For i = 0 To lenbmpSource - 4 Step TextBoxComparaPixels.Text
+            ' mixes up the channels. A step below 1 is taken as 1, so the loop always ends.
+            For i = 0 To lenbmpSource - 4 Step Math.Max(1, CInt(TextBoxComparaPixels.Text))
                 ' Each sum is R + G + B, from 0 to 765, and the difference is compared with the
                 ' trackbar threshold.
                 rSource = arrSource(i + red)
@@ -172,6 +174,9 @@ Partial Public Class Form1
             imgY.UnlockBits(bmdModify)
             Return imgY
         Catch ex As Exception
+            ' A failure after locking leaves the bitmaps usable.
+            If bmdModify IsNot Nothing Then imgY.UnlockBits(bmdModify)
+            If bmdSource IsNot Nothing Then imgx.UnlockBits(bmdSource)
             MsgBox(ex.Message + vbCrLf + ex.StackTrace + vbCrLf)
             Return (imgx)
         End Try

@@ -29,8 +29,14 @@ Public Class AntesDepoisC4namesTestes
             Janela.ButtonC4names.Visible = True 'o designer deixa o botão oculto
             Janela.ButtonC4names.PerformClick()
             Espera(Janela)
+            File.WriteAllText(Path.Combine(Pasta, "outro.flv"), "")
+            Janela.TextBox8.Text = "x"
+            Janela.ButtonC4names.PerformClick()
+            Espera(Janela)
+            Assert.StartsWith("ErroC4: ", Janela.RichTextBoxErros.Text)
+            Assert.Equal(0, Janela.ProgressBar1.Value)
         End Using
-        Assert.Equal("show-clip-" & Format(Criado, "yyyy-MM-dd_HH\hmm\mss\s") & ".flv", Arquivos(Pasta))
+        Assert.Equal("outro.flv show-clip-" & Format(Criado, "yyyy-MM-dd_HH\hmm\mss\s") & ".flv", Arquivos(Pasta))
     End Sub
 
 End Class

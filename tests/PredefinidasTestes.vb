@@ -59,8 +59,8 @@ Public Class PredefinidasTestes
 
     <Fact>
     Public Sub ListaSalvaAbreERemoveOsTextos()
-        Dim Pasta = PastaNova("foto-lixo.txt", "casa-velha.txt", "nada.txt")
-        Dim Lista As String = "-aaa" & vbLf & "-bbb" & vbLf & "-ccc" & vbLf & "-ddd" & vbLf & "-eee" & vbLf & "-lixo" & vbLf & "-velha"
+        Dim Pasta = PastaNova("foto-lixo.txt", "casa-velha.txt", "nada.txt", "x-z")
+        Dim Lista As String = "-aaa" & vbLf & "-bbb" & vbLf & "-ccc" & vbLf & "-ddd" & vbLf & "-eee" & vbLf & "-lixo" & vbLf & "-velha" & vbLf & "-z"
         Using Janela = Abre(Pasta)
             Janela.Renomeia.SelectedTab = Janela.TabPage5
             Janela.RichTextBoxLista.Text = Lista
@@ -74,7 +74,7 @@ Public Class PredefinidasTestes
             Assert.Equal("", Janela.RichTextBoxErros.Text)
             Assert.True(Janela.ButtonIniciaAba1.Enabled)
         End Using
-        Assert.Equal("_lista.txt casa.txt foto.txt nada.txt", Arquivos(Pasta))
+        Assert.Equal("_lista.txt casa.txt foto.txt nada.txt x", Arquivos(Pasta))
     End Sub
 
     <Fact>

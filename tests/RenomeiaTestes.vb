@@ -58,6 +58,18 @@ Public Class RenomeiaTestes
             Inicia(Janela)
             Assert.Equal("g005.txt g007.txt g012.txt", Arquivos(Pasta))
         End Using
+
+        Pasta = PastaNova("f3.txt", "f7.txt")
+        Using Janela = Abre(Pasta)
+            Janela.CheckBoxLoopingDigitos1.Checked = True
+            Janela.TextBoxLoopInicio1.Text = "0"
+            Janela.TextBoxLoopFim1.Text = "5"
+            Janela.TextBoxLoopDigitos1Original.Text = "1"
+            Janela.TextBoxExpressaoOriginal.Text = "f$.txt"
+            Janela.TextBoxExpressaoSubstituta.Text = "g$.txt"
+            Inicia(Janela)
+            Assert.Equal("f7.txt g003.txt", Arquivos(Pasta))
+        End Using
     End Sub
 
     <Fact>
@@ -173,6 +185,12 @@ Public Class RenomeiaTestes
                 Assert.Equal(Esperado, Arquivos(Path.Combine(Pasta, Sub1)))
             Next
             Assert.Equal(Pasta & "/", Janela.Label44.Text.Replace("\", "/"))
+
+            Janela.CheckBoxMacroMinusculas.Checked = True
+            Janela.TextBoxRange.Text = "x"
+            Inicia(Janela)
+            Assert.StartsWith("ErroSP: ", Janela.RichTextBoxErros.Text)
+            Assert.Equal(Pasta & "/", Janela.Label44.Text.Replace("\", "/"))
         End Using
     End Sub
 
@@ -193,6 +211,87 @@ Public Class RenomeiaTestes
             Assert.False(Janela.BWMacros.IsBusy)
             Assert.Equal("a999999.txt b000001.txt", Arquivos(Pasta))
         End Using
+    End Sub
+
+    'Interrompe é clicado quando o rótulo passa a conter o texto
+    Private Sub InterrompeQuando(Janela As Form1, Rotulo As Label, Texto As String)
+        AddHandler Rotulo.TextChanged, Sub() If Rotulo.Text.Contains(Texto) Then Janela.Button2.PerformClick()
+    End Sub
+
+    Private Function LarguraDinamica(Marca As String, Caixa As Func(Of Form1, CheckBox), Dinamico As Func(Of Form1, CheckBox), Fim As Func(Of Form1, TextBox), Substituto As Func(Of Form1, TextBox)) As String
+        Dim Pasta = PastaNova("a00001.txt")
+        Using Janela = Abre(Pasta)
+            Caixa(Janela).Checked = True
+            Dinamico(Janela).Checked = True
+            Fim(Janela).Text = "20"
+            Substituto(Janela).Text = "5"
+            Janela.TextBoxExpressaoOriginal.Text = "a" & Marca & "."
+            Janela.TextBoxExpressaoSubstituta.Text = "b" & Marca & "."
+            InterrompeQuando(Janela, Janela.LabelAndamentodasBuscas, "a01.")
+            Inicia(Janela)
+        End Using
+        Return Arquivos(Pasta)
+    End Function
+
+    <Fact>
+    Public Sub InterrompeValeParaAExecucaoInteira()
+        'interrompido na largura 2, as larguras 3 a 5 não rodam
+        Assert.Equal("a00001.txt", LarguraDinamica("$", Function(j) j.CheckBoxLoopingDigitos1, Function(j) j.CheckBoxAcrescimoDinamico1, Function(j) j.TextBoxLoopFim1, Function(j) j.TextBoxLoopDigitos1Substituto))
+        Assert.Equal("a00001.txt", LarguraDinamica("#", Function(j) j.CheckBoxLoopingDigitos2, Function(j) j.CheckBoxAcrescimoDinamico2, Function(j) j.TextBoxLoopFim2, Function(j) j.TextBoxLoopDigitos2Substituto))
+
+        'interrompido na primeira subpasta, a segunda não roda
+        Dim Pasta = PastaNova()
+        For Each Sub1 In {"um", "dois"}
+            Directory.CreateDirectory(Path.Combine(Pasta, Sub1))
+            File.WriteAllText(Path.Combine(Pasta, Sub1, "a_1.txt"), "")
+        Next
+        Using Janela = Abre(Pasta)
+            Janela.CheckBoxSubs.Checked = True
+            Janela.TextBoxExpressaoOriginal.Text = "_"
+            Janela.TextBoxExpressaoSubstituta.Text = "-"
+            InterrompeQuando(Janela, Janela.Label44, "")
+            Inicia(Janela)
+        End Using
+        Assert.Equal("a_1.txt a_1.txt", Arquivos(Path.Combine(Pasta, "um")) & " " & Arquivos(Path.Combine(Pasta, "dois")))
+
+        'repetições: interrompido no primeiro arquivo, o segundo não é renomeado
+        Pasta = PastaNova("abcdeabcde.txt", "fghijfghij.txt")
+        Using Janela = Abre(Pasta)
+            Janela.CheckBoxEliminaRepeticoes.Checked = True
+            InterrompeQuando(Janela, Janela.Label2, "")
+            Inicia(Janela)
+        End Using
+        Assert.Equal("abcdeabcde.txt fghijfghij.txt", Arquivos(Pasta))
+    End Sub
+
+    <Fact>
+    Public Sub RepetidaComNomeJaEmRepetidosGanhaSufixo()
+        Dim Pasta = PastaNova()
+        Directory.CreateDirectory(Path.Combine(Pasta, "repetidos"))
+        For Each Nome In {"p", "q"}
+            File.WriteAllText(Path.Combine(Pasta, "repetidos", Nome & "-1.jpg"), "velha")
+            Imagem(Pasta, Nome & "-1.jpg", Color.White)
+        Next
+        Using Maior As New Bitmap(120, 80) 'mais pixels que p-1.jpg
+            Using Pincel = Graphics.FromImage(Maior)
+                Pincel.Clear(Color.White)
+            End Using
+            Maior.Save(Path.Combine(Pasta, "p_1.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        'os mesmos pixels de q-1.jpg, com mais bytes
+        File.WriteAllBytes(Path.Combine(Pasta, "q_1.jpg"), File.ReadAllBytes(Path.Combine(Pasta, "q-1.jpg")).Concat(New Byte(99) {}).ToArray())
+        Using Janela = Abre(Pasta)
+            Janela.TextBoxExtensao.Text = ".jpg"
+            Janela.CheckBoxAjustaNumeracao.Checked = False
+            Janela.CheckBoxEliminaRepetidas.Checked = False
+            Janela.TextBoxExpressaoOriginal.Text = "_1"
+            Janela.TextBoxExpressaoSubstituta.Text = "-1"
+            Inicia(Janela)
+            Assert.Equal("", Janela.RichTextBoxErros.Text)
+        End Using
+        Assert.Equal("p-1.jpg q-1.jpg", Arquivos(Pasta))
+        Assert.Equal("p-1.jpg p-1a.jpg q-1.jpg q-1a.jpg", Arquivos(Path.Combine(Pasta, "repetidos")))
+        Assert.Equal(120, Image.FromFile(Path.Combine(Pasta, "p-1.jpg")).Width)
     End Sub
 
     <Fact>
