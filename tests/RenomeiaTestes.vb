@@ -213,9 +213,10 @@ Public Class RenomeiaTestes
         End Using
     End Sub
 
-    'Interrompe é clicado quando o rótulo passa a conter o texto
+    'Interrompe é clicado uma vez, quando o rótulo passa a conter o texto
     Private Sub InterrompeQuando(Janela As Form1, Rotulo As Label, Texto As String)
-        AddHandler Rotulo.TextChanged, Sub() If Rotulo.Text.Contains(Texto) Then Janela.Button2.PerformClick()
+        Dim Clicado As Boolean = False
+        AddHandler Rotulo.TextChanged, Sub() If Not Clicado And Rotulo.Text.Contains(Texto) Then Clicado = True : Janela.Button2.PerformClick()
     End Sub
 
     Private Function LarguraDinamica(Marca As String, Caixa As Func(Of Form1, CheckBox), Dinamico As Func(Of Form1, CheckBox), Fim As Func(Of Form1, TextBox), Substituto As Func(Of Form1, TextBox)) As String
