@@ -57,18 +57,15 @@ Public Class RenomeiaTestes
             Assert.Equal("0", Janela.TextBoxLoopDigitos1Original.Text)
             Inicia(Janela)
             Assert.Equal("g005.txt g007.txt g012.txt", Arquivos(Pasta))
-        End Using
 
-        Pasta = PastaNova("f3.txt", "f7.txt")
-        Using Janela = Abre(Pasta)
+            'largura 1 com fim abaixo de 9: f7 fica fora
+            File.WriteAllText(Path.Combine(Pasta, "f3.txt"), "")
+            File.WriteAllText(Path.Combine(Pasta, "f7.txt"), "")
             Janela.CheckBoxLoopingDigitos1.Checked = True
-            Janela.TextBoxLoopInicio1.Text = "0"
+            Janela.CheckBoxAcrescimoDinamico1.Checked = False
             Janela.TextBoxLoopFim1.Text = "5"
-            Janela.TextBoxLoopDigitos1Original.Text = "1"
-            Janela.TextBoxExpressaoOriginal.Text = "f$.txt"
-            Janela.TextBoxExpressaoSubstituta.Text = "g$.txt"
             Inicia(Janela)
-            Assert.Equal("f7.txt g003.txt", Arquivos(Pasta))
+            Assert.Equal("f7.txt g003.txt g005.txt g007.txt g012.txt", Arquivos(Pasta))
         End Using
     End Sub
 
