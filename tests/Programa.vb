@@ -12,6 +12,16 @@ Module Programa
         Return Pasta
     End Function
 
+    'uma pasta nova com as subpastas dadas, cada uma com um a_1.txt
+    Function PastaComSubpastas(ParamArray Subpastas() As String) As String
+        Dim Pasta = PastaNova()
+        For Each Sub1 In Subpastas
+            Directory.CreateDirectory(Path.Combine(Pasta, Sub1))
+            File.WriteAllText(Path.Combine(Pasta, Sub1, "a_1.txt"), "")
+        Next
+        Return Pasta
+    End Function
+
     'A validade conta a partir do arquivo do executável em curso na pasta atual; no teste o
     'executável em curso é o do test host, por isso a cópia do programa leva esse nome.
     Function Abre(Pasta As String, Optional ComPrograma As Boolean = True) As Form1

@@ -165,11 +165,7 @@ Public Class RenomeiaTestes
 
     <Fact>
     Public Sub SubpastasAPartirDe()
-        Dim Pasta = PastaNova()
-        For Each Sub1 In {"um", "dois", "tres"}
-            Directory.CreateDirectory(Path.Combine(Pasta, Sub1))
-            File.WriteAllText(Path.Combine(Pasta, Sub1, "a_1.txt"), "")
-        Next
+        Dim Pasta = PastaComSubpastas("um", "dois", "tres")
         Using Janela = Abre(Pasta)
             Janela.CheckBoxSubs.Checked = True
             Janela.TextBoxApartir.Text = "dois"
@@ -238,11 +234,7 @@ Public Class RenomeiaTestes
         Assert.Equal("a00001.txt", LarguraDinamica("#", Function(j) j.CheckBoxLoopingDigitos2, Function(j) j.CheckBoxAcrescimoDinamico2, Function(j) j.TextBoxLoopFim2, Function(j) j.TextBoxLoopDigitos2Substituto))
 
         'interrompido na primeira subpasta, a segunda não roda
-        Dim Pasta = PastaNova()
-        For Each Sub1 In {"um", "dois"}
-            Directory.CreateDirectory(Path.Combine(Pasta, Sub1))
-            File.WriteAllText(Path.Combine(Pasta, Sub1, "a_1.txt"), "")
-        Next
+        Dim Pasta = PastaComSubpastas("um", "dois")
         Using Janela = Abre(Pasta)
             Janela.CheckBoxSubs.Checked = True
             Janela.TextBoxExpressaoOriginal.Text = "_"
