@@ -154,8 +154,8 @@ Partial Public Class Form1
                             End If
                             Ratio = W / H
                         Else
-                            ' A copy of 5 bytes or less means its source is discarded: the source file
-                            ' is deleted and counted in TotalRemovido, and deletion errors are
+                            ' A copy of 5 bytes or less means its source is discarded: the source
+                            ' file is deleted and counted in TotalRemovido, and deletion errors are
                             ' ignored.
                             If ArquivoTemp1Tamanho <= 5 Then
                                 Try

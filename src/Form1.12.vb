@@ -213,6 +213,7 @@ Partial Public Class Form1
         Next
         ProgressBar1.Value = 0
         LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
+        EliminaTemps() 'cópias das imagens comparadas quando o nome já existe
     End Sub
 
     Private Sub ButtonC4names_Click(sender As Object, e As System.EventArgs) Handles ButtonC4names.Click

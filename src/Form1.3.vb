@@ -525,8 +525,8 @@ Partial Public Class Form1
                                         Try
                                             ' RenameFile takes a bare new name as its second
                                             ' argument, not a path, so the file stays in
-                                            ' DirDiretorio. Errors are swallowed here and the
-                                            ' counter below still adds one.
+                                            ' DirDiretorio. Errors go to the outer Catch and are
+                                            ' not counted.
                                             My.Computer.FileSystem.RenameFile(DirDiretorio.FullName & oFileInfoName, NovoNome.ToString)
                                         Catch ex As Exception
                                             Throw

@@ -18,6 +18,18 @@ Public Class AntesDepoisC4namesTestes
         Assert.Equal("Artista.mp3 Sem separador.mp3", MantemNome(" - ", True))
         Assert.Equal("Musica.mp3 Sem separador.mp3", MantemNome(" - ", False))
         Assert.Equal("Artista - Musica.mp3 Sem separador.mp3", MantemNome("", True))
+
+        'nome já existente: as imagens são comparadas e as cópias temporárias não ficam na pasta
+        Dim Pasta = PastaNova()
+        Imagem(Pasta, "a.jpg", Drawing.Color.White)
+        Imagem(Pasta, "a - x.jpg", Drawing.Color.White)
+        Using Janela = Abre(Pasta)
+            Janela.TextBoxExtensao.Text = ".jpg"
+            Janela.TextBoxAntesDepois.Text = " - "
+            Janela.ButtonManterAntesDepois.PerformClick()
+            Espera(Janela)
+        End Using
+        Assert.Equal("a.jpg", Arquivos(Pasta))
     End Sub
 
     <Fact>
