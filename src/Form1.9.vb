@@ -108,7 +108,7 @@ Partial Public Class Form1
     ''' equal the size of both images.
     ''' </summary>
     Private Function Diff1(ByVal imgx As Bitmap, ByVal imgY As Bitmap) As Image
-        Dim bmdSource, bmdModify As Imaging.BitmapData
+        Dim bmdSource As Imaging.BitmapData = Nothing, bmdModify As Imaging.BitmapData = Nothing
         Try
             If imgx.Size <> imgY.Size Then
                 Return imgY
