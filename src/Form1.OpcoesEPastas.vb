@@ -98,7 +98,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonContemTextoSim.CheckedChanged
+    Private Sub RadioButtonContemTextoSim_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonContemTextoSim.CheckedChanged
         If RadioButtonContemTextoSim.Checked = True Then
             GroupBox4.ForeColor = Color.Chartreuse
         Else
@@ -106,7 +106,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonContemTextoNao.CheckedChanged
+    Private Sub RadioButtonContemTextoNao_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonContemTextoNao.CheckedChanged
         If RadioButtonContemTextoNao.Checked = True Then
             TextBoxContenhaTexto.Text = ""
             TextBoxContenhaTexto.Visible = True
@@ -143,7 +143,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAlteraCaixaSim.CheckedChanged
+    Private Sub RadioButtonAlteraCaixaSim_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAlteraCaixaSim.CheckedChanged
         If RadioButtonAlteraCaixaSim.Checked = True Then
             CheckBoxIniciaisMinusculasPraMaiusculas.Visible = True
             CheckBoxTodasMaiusculas.Visible = True
@@ -161,7 +161,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAlteraCaixaNao.CheckedChanged
+    Private Sub RadioButtonAlteraCaixaNao_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonAlteraCaixaNao.CheckedChanged
         If RadioButtonAlteraCaixaNao.Checked = True Then
             CheckBoxIniciaisMinusculasPraMaiusculas.Visible = False
             CheckBoxTodasMaiusculas.Visible = False
@@ -179,21 +179,21 @@ Partial Public Class Form1
     ''' The three case options exclude each other. Unchecking the others raises their handlers,
     ''' which act only on True, so the changes do not loop.
     ''' </summary>
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxIniciaisMinusculasPraMaiusculas.CheckedChanged
+    Private Sub CheckBoxIniciaisMinusculasPraMaiusculas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxIniciaisMinusculasPraMaiusculas.CheckedChanged
         If CheckBoxIniciaisMinusculasPraMaiusculas.Checked = True Then
             CheckBoxTodasMaiusculas.Checked = False
             CheckBoxTodasMinusculas.Checked = False
         End If
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTodasMaiusculas.CheckedChanged
+    Private Sub CheckBoxTodasMaiusculas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTodasMaiusculas.CheckedChanged
         If CheckBoxTodasMaiusculas.Checked = True Then
             CheckBoxIniciaisMinusculasPraMaiusculas.Checked = False
             CheckBoxTodasMinusculas.Checked = False
         End If
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTodasMinusculas.CheckedChanged
+    Private Sub CheckBoxTodasMinusculas_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxTodasMinusculas.CheckedChanged
         If CheckBoxTodasMinusculas.Checked = True Then
             CheckBoxIniciaisMinusculasPraMaiusculas.Checked = False
             CheckBoxTodasMaiusculas.Checked = False
@@ -225,7 +225,7 @@ Partial Public Class Form1
     ''' GroupBox7 is shared by three handlers; the box changed last sets its color, so unchecking
     ''' one turns the group blue even while another is still checked.
     ''' </summary>
-    Private Sub CheckBoxLoopingDigitos2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxLoopingDigitos1.CheckedChanged
+    Private Sub CheckBoxLoopingDigitos1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxLoopingDigitos1.CheckedChanged
         If CheckBoxLoopingDigitos1.Checked = True Then
             GroupBox7.ForeColor = Color.Chartreuse
             CheckBoxLoopingDigitos1.ForeColor = Color.Chartreuse
@@ -243,7 +243,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBoxLoopingDigitos1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxLoopingDigitos2.CheckedChanged
+    Private Sub CheckBoxLoopingDigitos2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxLoopingDigitos2.CheckedChanged
         If CheckBoxLoopingDigitos2.Checked = True Then
             GroupBox7.ForeColor = Color.Chartreuse
             CheckBoxLoopingDigitos2.ForeColor = Color.Chartreuse
@@ -261,7 +261,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub CheckBoxCaractereCoringa_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxCaractereCoringa1.CheckedChanged
+    Private Sub CheckBoxCaractereCoringa1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxCaractereCoringa1.CheckedChanged
         If CheckBoxCaractereCoringa1.Checked = True Then
             GroupBox7.ForeColor = Color.Chartreuse
             CheckBoxCaractereCoringa1.ForeColor = Color.Chartreuse
