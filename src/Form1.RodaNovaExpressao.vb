@@ -74,7 +74,7 @@ Partial Public Class Form1
                                 ' only in case is therefore listed but skipped here.
                                 If oFileInfo.Name.ToString.Contains(NovaExpressaoOriginal.ToString) Then
                                     LabelNomeNovo.Text = "..."
-                                    LabelNomeAntigo.Text = CStr(oFileInfo.Name.ToString)
+                                    LabelNomeAntigo.Text = oFileInfo.Name
 
                                     ' With the "yes" option, only names containing the filter text
                                     ' go on. Otherwise, names containing it are skipped. Both
@@ -139,34 +139,34 @@ Partial Public Class Form1
                                     If CheckBoxMudaTracosEspecial.ForeColor = Color.Chartreuse Or Labell11.ForeColor = Color.Chartreuse Then
                                         ' Criando verificações caso o usuário queira a adição de tracinhos para que apareçam únicos arquivos com a expressão. Porque caso não ocorra assim, podem surgir duplicações na lista.
 
-                                        Dim L9S_ComeCaraCter_A, L9S_ComeCaraCter_B As Integer
-                                        Dim L9S_C_Que_D, L9S_E As String
+                                        Dim PosicaoTraco, PosicaoPrefixo As Integer
+                                        Dim Prefixo, InicioDoNome As String
 
                                         ' When the check box or the label shows Chartreuse, the
                                         ' name is checked for crowding first. The search for "-"
                                         ' starts at position 2, so a leading dash is ignored. If
                                         ' the expression has no later dash, the check is skipped.
                                         ' Example: "TempGrande-30" gives the prefix "TempGrande".
-                                        L9S_ComeCaraCter_A = InStr(2, NovaExpressaoOriginal, "-")
-                                        If L9S_ComeCaraCter_A > 0 Then
-                                            L9S_C_Que_D = Mid(NovaExpressaoOriginal, 1, L9S_ComeCaraCter_A - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
-                                            L9S_ComeCaraCter_B = InStr(1, oFileInfo.Name, L9S_C_Que_D)
-                                            If L9S_ComeCaraCter_B > 0 Then
+                                        PosicaoTraco = InStr(2, NovaExpressaoOriginal, "-")
+                                        If PosicaoTraco > 0 Then
+                                            Prefixo = Mid(NovaExpressaoOriginal, 1, PosicaoTraco - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
+                                            PosicaoPrefixo = InStr(1, oFileInfo.Name, Prefixo)
+                                            If PosicaoPrefixo > 0 Then
                                                 ' This keeps the file name up to the end of the
                                                 ' prefix plus one more character. For
-                                                ' "TempGrande-30-JAN22.txt", B is 1 and the length
+                                                ' "TempGrande-30-JAN22.txt", PosicaoPrefixo is 1 and the length
                                                 ' is 1 + 10 = 11, giving "TempGrande-".
-                                                L9S_E = Mid(oFileInfo.Name, 1, L9S_ComeCaraCter_B + L9S_C_Que_D.Length)
-                                                Dim L9S_Identico_L8CC_G_ As FileInfo() = DirDiretorio.GetFiles(L9S_E.ToString & "*" & Extensao.ToString)
+                                                InicioDoNome = Mid(oFileInfo.Name, 1, PosicaoPrefixo + Prefixo.Length)
+                                                Dim ArquivosComMesmoInicio As FileInfo() = DirDiretorio.GetFiles(InicioDoNome & "*" & Extensao.ToString)
                                                 ' If more than three files in the folder start with
                                                 ' that cut name and end with Extensao, this file is
                                                 ' left as it is. With three or fewer, it goes on to
                                                 ' be renamed.
-                                                If L9S_Identico_L8CC_G_.Length > 3 Then GoTo Salta
-                                                L9S_Identico_L8CC_G_ = Nothing
-                                                L9S_ComeCaraCter_A = 0
-                                                L9S_C_Que_D = Nothing
-                                                L9S_ComeCaraCter_B = 0
+                                                If ArquivosComMesmoInicio.Length > 3 Then GoTo Salta
+                                                ArquivosComMesmoInicio = Nothing
+                                                PosicaoTraco = 0
+                                                Prefixo = Nothing
+                                                PosicaoPrefixo = 0
                                             End If
                                         End If
                                     End If
@@ -174,11 +174,11 @@ Partial Public Class Form1
                                     ' ########################################### 
                                     LabelNomeNovo.Text = NovoNome.ToString
                                     LabelTracinhos.Text = ">>>>"
-                                    If (NovoNome.ToString <> oFileInfo.Name.ToString) Then
+                                    If NovoNome <> oFileInfo.Name Then
                                         ' This is called only when the name really changes. The
                                         ' arguments are the extension with its dot, the new name
                                         ' and the old name.
-                                        RenomeiaTexto(CStr(oFileInfo.Extension.ToString), CStr(NovoNome.ToString), CStr(oFileInfo.Name.ToString))
+                                        RenomeiaTexto(oFileInfo.Extension, NovoNome, oFileInfo.Name)
                                     Else
                                         LabelTracinhos.Text = ">>>>> (nada a renomear)"
                                     End If
@@ -207,19 +207,17 @@ Salta:
                 Return True
             End If
 
-            Const Delimitador8m44 As String = "~"
-            Dim Dim8m44() As String
-            Dim qtas7 As Integer
-            qtas7 = 0
+            Const Delimitador As String = "~"
+            Dim ArquivosDaLista() As String
 
             ' Each piece is one file name with its extension. Empty pieces, from a doubled "~" or
             ' one at either end, fail the existence check below and are shown as missing.
-            Dim8m44 = RTBOfile.Split(Delimitador8m44)
+            ArquivosDaLista = RTBOfile.Split(Delimitador)
 
 
             cont = 0
             ProgressBar1.Value = 0
-            For Each ArquivosChecados8m44 As String In Dim8m44
+            For Each ArquivoDaLista As String In ArquivosDaLista
                 Application.DoEvents()
                 If interrompe Then
 
@@ -231,31 +229,31 @@ Salta:
                 ProgressBar1.Maximum = 100
                 ' cont is raised before this line, so the bar reaches 100 % on the last entry of
                 ' the split list.
-                ProgressBar1.Value = (cont * 100) / Dim8m44.Length
+                ProgressBar1.Value = (cont * 100) / ArquivosDaLista.Length
 
                 ChangeProgBarColor(ProgressBar1, Form1.ProgressBarColor.Green)
                 LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
                 LabelContagem.Text = cont.ToString & " / " & TotalNaPasta.ToString
-                NovoNome = ArquivosChecados8m44.ToString 'NovoNomo é o nome do arquivo que está sendo analisado no momento inclusive com extensão.
+                NovoNome = ArquivoDaLista 'NovoNomo é o nome do arquivo que está sendo analisado no momento inclusive com extensão.
                 LabelTracinhos.Text = ">>>"
-                If (System.IO.File.Exists(DirDiretorio.FullName & ArquivosChecados8m44.ToString) = True) And
-                    (ArquivosChecados8m44.ToString.ToLower.StartsWith("temp1") = False) And
-                    (ArquivosChecados8m44.ToString.ToLower.StartsWith("temp2") = False) And
-                    (ArquivosChecados8m44.ToString.ToLower.StartsWith("temp3") = False) Then 'Localiza o arquivo na pasta.
+                If (System.IO.File.Exists(DirDiretorio.FullName & ArquivoDaLista) = True) And
+                    (ArquivoDaLista.ToLower.StartsWith("temp1") = False) And
+                    (ArquivoDaLista.ToLower.StartsWith("temp2") = False) And
+                    (ArquivoDaLista.ToLower.StartsWith("temp3") = False) Then 'Localiza o arquivo na pasta.
 
                     ' Entries without the expression are passed over, and the label stays at
                     ' ">>>".
-                    If ArquivosChecados8m44.ToString.ToString.Contains(NovaExpressaoOriginal.ToString) Then
+                    If ArquivoDaLista.Contains(NovaExpressaoOriginal.ToString) Then
                         LabelNomeNovo.Text = "..."
-                        LabelNomeAntigo.Text = CStr(ArquivosChecados8m44.ToString.ToString)
+                        LabelNomeAntigo.Text = ArquivoDaLista
 
                         If RadioButtonContemTextoSim.Checked = True Then
                             If TextBoxContenhaTexto.Text <> Nothing Then
-                                If ArquivosChecados8m44.ToString.ToUpper.Contains(TextBoxContenhaTexto.Text.ToUpper) = False Then GoTo Salta2
+                                If ArquivoDaLista.ToUpper.Contains(TextBoxContenhaTexto.Text.ToUpper) = False Then GoTo Salta2
                             End If
                         Else
                             If TextBoxContenhaTexto.Text <> Nothing Then
-                                If ArquivosChecados8m44.ToString.ToUpper.Contains(TextBoxContenhaTexto.Text.ToUpper) Then GoTo Salta2
+                                If ArquivoDaLista.ToUpper.Contains(TextBoxContenhaTexto.Text.ToUpper) Then GoTo Salta2
                             End If
                         End If
 
@@ -297,23 +295,23 @@ Salta:
                         If CheckBoxMudaTracosEspecial.ForeColor = Color.Chartreuse Or Labell11.ForeColor = Color.Chartreuse Then
                             ' Criando verificações caso o usuário queira a adição de tracinhos para que apareçam únicos arquivos com a expressão. Porque caso não ocorra assim, podem surgir duplicações na lista.
 
-                            Dim L9S_ComeCaraCter_A, L9S_ComeCaraCter_B As Integer
-                            Dim L9S_C_Que_D, L9S_E As String
+                            Dim PosicaoTraco, PosicaoPrefixo As Integer
+                            Dim Prefixo, InicioDoNome As String
 
                             ' The same crowding check as in the folder-listing path, here applied
                             ' to the name taken from RTBOfile.
-                            L9S_ComeCaraCter_A = InStr(2, NovaExpressaoOriginal, "-")
-                            If L9S_ComeCaraCter_A > 0 Then
-                                L9S_C_Que_D = Mid(NovaExpressaoOriginal, 1, L9S_ComeCaraCter_A - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
-                                L9S_ComeCaraCter_B = InStr(1, ArquivosChecados8m44.ToString, L9S_C_Que_D)
-                                If L9S_ComeCaraCter_B > 0 Then
-                                    L9S_E = Mid(ArquivosChecados8m44.ToString, 1, L9S_ComeCaraCter_B + L9S_C_Que_D.Length)
-                                    Dim L9S_Identico_L8CC_G_ As FileInfo() = DirDiretorio.GetFiles(L9S_E.ToString & "*" & Extensao.ToString)
-                                    If L9S_Identico_L8CC_G_.Length > 3 Then GoTo Salta2
-                                    L9S_Identico_L8CC_G_ = Nothing
-                                    L9S_ComeCaraCter_A = 0
-                                    L9S_C_Que_D = Nothing
-                                    L9S_ComeCaraCter_B = 0
+                            PosicaoTraco = InStr(2, NovaExpressaoOriginal, "-")
+                            If PosicaoTraco > 0 Then
+                                Prefixo = Mid(NovaExpressaoOriginal, 1, PosicaoTraco - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
+                                PosicaoPrefixo = InStr(1, ArquivoDaLista, Prefixo)
+                                If PosicaoPrefixo > 0 Then
+                                    InicioDoNome = Mid(ArquivoDaLista, 1, PosicaoPrefixo + Prefixo.Length)
+                                    Dim ArquivosComMesmoInicio As FileInfo() = DirDiretorio.GetFiles(InicioDoNome & "*" & Extensao.ToString)
+                                    If ArquivosComMesmoInicio.Length > 3 Then GoTo Salta2
+                                    ArquivosComMesmoInicio = Nothing
+                                    PosicaoTraco = 0
+                                    Prefixo = Nothing
+                                    PosicaoPrefixo = 0
                                 End If
                             End If
                         End If
@@ -321,10 +319,10 @@ Salta:
                         ' ###########################################    
                         LabelNomeNovo.Text = NovoNome.ToString
                         LabelTracinhos.Text = ">>>>"
-                        If (NovoNome.ToString <> ArquivosChecados8m44.ToString) Then
+                        If NovoNome <> ArquivoDaLista Then
                             ' The extension is passed with its dot, as in the folder-listing path:
                             ' "a.txt" gives ".txt" and "b.jpeg" gives ".jpeg".
-                            RenomeiaTexto(CStr(Path.GetExtension(ArquivosChecados8m44)).ToString, CStr(NovoNome.ToString), CStr(ArquivosChecados8m44.ToString))
+                            RenomeiaTexto(Path.GetExtension(ArquivoDaLista), NovoNome, ArquivoDaLista)
                         Else
                             LabelTracinhos.Text = ">>>>> (nada a renomear)"
                         End If
@@ -395,7 +393,7 @@ Salta2:
 
                         If oFileInfo.Name.ToString.Contains(NovaExpressaoOriginal.ToString) Then
                             LabelNomeNovo.Text = "..."
-                            LabelNomeAntigo.Text = CStr(oFileInfo.Name.ToString)
+                            LabelNomeAntigo.Text = oFileInfo.Name
 
                             If RadioButtonContemTextoSim.Checked = True Then
 
@@ -450,21 +448,21 @@ Salta2:
                             If CheckBoxMudaTracosEspecial.ForeColor = Color.Chartreuse Or Labell11.ForeColor = Color.Chartreuse Then
                                 ' Criando verificações caso o usuário queira a adição de tracinhos para que apareçam únicos arquivos com a expressão. Porque caso não ocorra assim, podem surgir duplicações na lista.
 
-                                Dim L9S_ComeCaraCter_A, L9S_ComeCaraCter_B As Integer
-                                Dim L9S_C_Que_D, L9S_E As String
+                                Dim PosicaoTraco, PosicaoPrefixo As Integer
+                                Dim Prefixo, InicioDoNome As String
 
-                                L9S_ComeCaraCter_A = InStr(2, NovaExpressaoOriginal, "-")
-                                If L9S_ComeCaraCter_A > 0 Then
-                                    L9S_C_Que_D = Mid(NovaExpressaoOriginal, 1, L9S_ComeCaraCter_A - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
-                                    L9S_ComeCaraCter_B = InStr(1, oFileInfo.Name, L9S_C_Que_D)
-                                    If L9S_ComeCaraCter_B > 0 Then
-                                        L9S_E = Mid(oFileInfo.Name, 1, L9S_ComeCaraCter_B + L9S_C_Que_D.Length)
-                                        Dim L9S_Identico_L8CC_G_ As FileInfo() = DirDiretorio.GetFiles(L9S_E.ToString & "*" & Extensao.ToString)
-                                        If L9S_Identico_L8CC_G_.Length > 3 Then GoTo Salta
-                                        L9S_Identico_L8CC_G_ = Nothing
-                                        L9S_ComeCaraCter_A = 0
-                                        L9S_C_Que_D = Nothing
-                                        L9S_ComeCaraCter_B = 0
+                                PosicaoTraco = InStr(2, NovaExpressaoOriginal, "-")
+                                If PosicaoTraco > 0 Then
+                                    Prefixo = Mid(NovaExpressaoOriginal, 1, PosicaoTraco - 1) ' Serve para descobrir os arquivos com a mesma terminação começando pela mais simples possível. Exemplo. Antes, estava como "TempGrande-" Pode acontecer o caso de existirem os arquivos "TempGrande-30-JAN22.txt" e também "TempGrande-30-JAN22b.txt" O que causa a expressão existir duplicada na lista.
+                                    PosicaoPrefixo = InStr(1, oFileInfo.Name, Prefixo)
+                                    If PosicaoPrefixo > 0 Then
+                                        InicioDoNome = Mid(oFileInfo.Name, 1, PosicaoPrefixo + Prefixo.Length)
+                                        Dim ArquivosComMesmoInicio As FileInfo() = DirDiretorio.GetFiles(InicioDoNome & "*" & Extensao.ToString)
+                                        If ArquivosComMesmoInicio.Length > 3 Then GoTo Salta
+                                        ArquivosComMesmoInicio = Nothing
+                                        PosicaoTraco = 0
+                                        Prefixo = Nothing
+                                        PosicaoPrefixo = 0
                                     End If
                                 End If
                             End If
@@ -472,8 +470,8 @@ Salta2:
                             ' ###########################################    
                             LabelNomeNovo.Text = NovoNome.ToString
                             LabelTracinhos.Text = ">>>>"
-                            If (NovoNome.ToString <> oFileInfo.Name.ToString) Then
-                                RenomeiaTexto(CStr(oFileInfo.Extension.ToString), CStr(NovoNome.ToString), CStr(oFileInfo.Name.ToString))
+                            If NovoNome <> oFileInfo.Name Then
+                                RenomeiaTexto(oFileInfo.Extension, NovoNome, oFileInfo.Name)
                             Else
                                 LabelTracinhos.Text = ">>>>> (nada a renomear)"
                             End If
