@@ -39,7 +39,7 @@ Partial Public Class Form1
 
                     Dim NomeOriginal As String = oFileInfo.Name
                     Dim pathOriginal As String = DirDiretorio.FullName
-                    Dim PathProtecaoLog As String = DirDiretorio.FullName & oFileInfo.Name
+                    Dim CaminhoArquivo As String = DirDiretorio.FullName & oFileInfo.Name
                     Dim NovoNome As String
                     Dim ExtensaoArquivo As String
                     Dim fso As Object
@@ -48,7 +48,7 @@ Partial Public Class Form1
 
                     ' DateCreated for the stamp is read from this object through late binding.
                     fso = CreateObject("Scripting.FileSystemObject")
-                    f = fso.GetFile(PathProtecaoLog)
+                    f = fso.GetFile(CaminhoArquivo)
 
                     ExtensaoArquivo = ".flv"
                     ' Text compare ignores case, as the "*.flv" listing does, and removes every
@@ -291,20 +291,18 @@ Partial Public Class Form1
             ' DirDiretorio back at the chosen folder.
             Try
 
-                Dim ArrayListX As New ArrayList
                 ' Only direct subfolders are listed, and the chosen folder itself is not processed
                 ' in this branch.
-                Dim dirGroups As String() = Directory.GetDirectories(DirDiretorioSubsRaiz.ToString)
-                ArrayListX.AddRange(dirGroups)
+                Dim Subpastas As String() = Directory.GetDirectories(DirDiretorioSubsRaiz.ToString)
 
-                For Each path As String In dirGroups
+                For Each Subpasta As String In Subpastas
 
                     ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                     If interrompe Then
                         Exit For
                     End If
 
-                    DirDiretorio = New System.IO.DirectoryInfo(path & "\")
+                    DirDiretorio = New System.IO.DirectoryInfo(Subpasta & "\")
                     Label44.Text = DirDiretorio.ToString
 
                     ' "\" means no start folder. Otherwise folders are skipped until the first
@@ -348,7 +346,7 @@ Partial Public Class Form1
 
                                 ProgressBar1.Value = 100
 
-                                For Xy = 0 To TotalNaPasta
+                                For Indice = 0 To TotalNaPasta
 
                                     ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                                     If interrompe Then
@@ -358,7 +356,7 @@ Partial Public Class Form1
                                     End If
 
                                     Label61.Text = "Total de " & TotalNaPasta.ToString & " ..."
-                                    oFileInfoX = oFileInfoCollectionX.GetValue(Xy)
+                                    oFileInfoX = oFileInfoCollectionX.GetValue(Indice)
                                     RTBOfile = RTBOfile & oFileInfoX.Name & "~"
                                     LabelAndamentodasBuscas.Text = "...analisando pasta (" & NumeroFiles.ToString & "/" & TotalNaPasta.ToString & ")"
                                     NumeroFiles += 1
@@ -436,7 +434,7 @@ PulaPasta:
 
                         ProgressBar1.Value = 100
 
-                        For Xy = 0 To TotalNaPasta
+                        For Indice = 0 To TotalNaPasta
 
                             ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                             If interrompe Then
@@ -445,7 +443,7 @@ PulaPasta:
                             End If
 
                             Label61.Text = "Total de " & TotalNaPasta.ToString & " ..."
-                            oFileInfoX = oFileInfoCollectionX.GetValue(Xy)
+                            oFileInfoX = oFileInfoCollectionX.GetValue(Indice)
                             RTBOfile = RTBOfile & oFileInfoX.Name & "~"
                             LabelAndamentodasBuscas.Text = "...analisando pasta (" & NumeroFiles.ToString & "/" & TotalNaPasta.ToString & ")"
                             NumeroFiles += 1

@@ -7,66 +7,66 @@ Partial Public Class Form1
 
         Try
             Dim TotalRepetidosRenomeado As Integer = 0
-            Dim FileNameToExtension As IO.FileInfo()
-            Dim FileNameToString As IO.FileInfo
-            FileNameToExtension = DirDiretorio.GetFiles("*.*")
-            If FileNameToExtension.Length >= 1 Then
+            Dim Arquivos As IO.FileInfo()
+            Dim Arquivo As IO.FileInfo
+            Arquivos = DirDiretorio.GetFiles("*.*")
+            If Arquivos.Length >= 1 Then
                 ProgressBar1.Value = 0
-                For Indice As Integer = 0 To FileNameToExtension.Length - 1
+                For Indice As Integer = 0 To Arquivos.Length - 1
                     ' The flag is cleared when a run starts, not here, so the run stops as a whole.
                     Application.DoEvents()
                     If interrompe = True Then Exit For
                     ProgressBar1.Maximum = 100
                     ' CInt rounds half to even. Item 25 of 200 gives 12.5, which shows as 12 %.
-                    ProgressBar1.Value = CInt(Indice * 100 / FileNameToExtension.Length)
+                    ProgressBar1.Value = CInt(Indice * 100 / Arquivos.Length)
                     ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
                     LabelPercentualBarra.Text = ProgressBar1.Value.ToString + " %"
                     LabelContagem.Text = Indice.ToString + " / " + TotalNaPasta.ToString
-                    FileNameToString = FileNameToExtension(Indice)
-                    Label2.Text = FileNameToString.Name.ToString
+                    Arquivo = Arquivos(Indice)
+                    Label2.Text = Arquivo.Name
 
                     Dim substring As String = "/"
-                    If IO.File.Exists(DirDiretorio.FullName & FileNameToString.Name) Then
+                    If IO.File.Exists(DirDiretorio.FullName & Arquivo.Name) Then
                         Try
-                            Dim newvalue As String = FileNameToString.Name
+                            Dim newvalue As String = Arquivo.Name
                             ' Mid is 1-based, so i is a start position, and names of 10 characters
                             ' or fewer are never checked. For a 20-character name, i runs from 1
                             ' to 10.
-                            For i As Integer = 1 To FileNameToString.Name.Length - 10 'deslocamento 5 letras
+                            For i As Integer = 1 To Arquivo.Name.Length - 10 'deslocamento 5 letras
                                 Application.DoEvents()
                                 If interrompe = True Then Exit For
-                                For j As Integer = 4 To FileNameToString.Name.Length
+                                For j As Integer = 4 To Arquivo.Name.Length
                                     Application.DoEvents()
                                     If interrompe = True Then Exit For
-                                    If i < FileNameToString.Name.Length - 5 Then '' se não é o úlltimo
+                                    If i < Arquivo.Name.Length - 5 Then '' se não é o úlltimo
                                         ' Mid takes j + 1 characters from position i, so a segment
                                         ' is at least 5 characters long, and Mid truncates at the
                                         ' end of the name. For "abcdeabcde.txt", i = 1 and j = 4
                                         ' give "abcde".
-                                        substring = Mid(FileNameToString.Name, i, j + 1)
+                                        substring = Mid(Arquivo.Name, i, j + 1)
                                         ' The match ignores case. A doubled segment is checked
                                         ' before the hyphen-joined form, so only one of the two
                                         ' replacements applies for a given segment.
-                                        If FileNameToString.Name.ToString.ToLower.Contains(substring.ToString.ToLower & substring.ToString.ToLower) Then
+                                        If Arquivo.Name.ToLower.Contains(substring.ToLower & substring.ToLower) Then
                                             ' Replace works on the lowercased name, so the new
                                             ' name comes out entirely lowercase. "AbcdeAbcde.txt"
                                             ' becomes "abcde.txt".
-                                            newvalue = Replace(FileNameToString.Name.ToString.ToLower, substring.ToString.ToLower & substring.ToString.ToLower, substring.ToString.ToLower)
-                                            LabelArquivoComRepeticao.Text = FileNameToString.Name.ToString
+                                            newvalue = Replace(Arquivo.Name.ToLower, substring.ToLower & substring.ToLower, substring.ToLower)
+                                            LabelArquivoComRepeticao.Text = Arquivo.Name
                                             LabelArquivoComRepeticaoNovoNome.Text = newvalue.ToString
                                             TotalRepetidosRenomeado += 1
                                             LabelTotalRepetidosRenomeados.Text = TotalRepetidosRenomeado.ToString
                                             ' Exit Try leaves both loops once the file is renamed,
                                             ' so its old name is not tested or counted again.
-                                            RenomeiaTexto(FileNameToString.Extension.ToString, newvalue.ToString, FileNameToString.Name.ToString)
+                                            RenomeiaTexto(Arquivo.Extension, newvalue, Arquivo.Name)
                                             Exit Try
-                                        ElseIf FileNameToString.Name.ToString.ToLower.Contains(substring.ToString.ToLower & "-" & substring.ToString.ToLower) Then
-                                            newvalue = Replace(FileNameToString.Name.ToString.ToLower, substring.ToString.ToLower & "-" & substring.ToString.ToLower, substring.ToString.ToLower)
-                                            LabelArquivoComRepeticao.Text = FileNameToString.Name.ToString
+                                        ElseIf Arquivo.Name.ToLower.Contains(substring.ToLower & "-" & substring.ToLower) Then
+                                            newvalue = Replace(Arquivo.Name.ToLower, substring.ToLower & "-" & substring.ToLower, substring.ToLower)
+                                            LabelArquivoComRepeticao.Text = Arquivo.Name
                                             LabelArquivoComRepeticaoNovoNome.Text = newvalue.ToString
                                             TotalRepetidosRenomeado += 1
                                             LabelTotalRepetidosRenomeados.Text = TotalRepetidosRenomeado.ToString
-                                            RenomeiaTexto(FileNameToString.Extension.ToString, newvalue.ToString, FileNameToString.Name.ToString)
+                                            RenomeiaTexto(Arquivo.Extension, newvalue, Arquivo.Name)
                                             Exit Try
                                         End If
                                     End If
@@ -80,7 +80,7 @@ Partial Public Class Form1
                 ProgressBar1.Value = 0
                 LabelPercentualBarra.Text = ProgressBar1.Value.ToString + " %"
             End If
-            Erase FileNameToExtension
+            Erase Arquivos
             LabelTotalRepetidosRenomeados.Text += "  FIM"
             LabelContagem.Text = "0 / 0"
             LabelTotalMovidoParaRepetidos.Text = 0
