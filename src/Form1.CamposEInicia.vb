@@ -23,13 +23,13 @@ Partial Public Class Form1
     Dim TotalRenomeado As Integer = 0
     Dim TotalMovido As Integer = 0
 
-    Dim y As String = "abcdefghijklmnopqrstuvwxyz"
-    Dim u As String = "áãâàéêíóõôúç"
+    Dim Minusculas As String = "abcdefghijklmnopqrstuvwxyz"
+    Dim Acentuadas As String = "áãâàéêíóõôúç"
 
-    Dim s As String = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
-    Dim q As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ"
-    Dim v As String = "abcdefghijklmnopqrstuvwxyz0123456789"
-    Dim z As String = "0123456789"
+    Dim Letras As String = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
+    Dim Maiusculas As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ"
+    Dim MinusculasEAlgarismos As String = "abcdefghijklmnopqrstuvwxyz0123456789"
+    Dim Algarismos As String = "0123456789"
 
     Private ToolTip1 As New System.Windows.Forms.ToolTip()
 

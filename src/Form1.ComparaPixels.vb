@@ -64,12 +64,12 @@ Partial Public Class Form1
                 Dim ArquivoTemp1Tamanho As Long = ArquivoTemp1Info.Length
                 Dim ArquivoTemp2Info As New System.IO.FileInfo(DirDiretorio.FullName & ArquivoTemp2.ToString())
                 Dim ArquivoTemp2Tamanho As Long = ArquivoTemp2Info.Length
-                Dim Delay As Integer = 0
+                Dim Tentativas As Integer = 0
                 Dim Prosseguir As Boolean = True
                 Dim Prosseguir2 As Boolean = True
-                Delay = 0
+                Tentativas = 0
                 While True
-                    Delay = Delay + 1
+                    Tentativas = Tentativas + 1
                     Try
                         If File.Exists(DirDiretorio.FullName & ArquivoTemp1.ToString()) And File.Exists(DirDiretorio.FullName & ArquivoTemp2.ToString()) And ArquivoTemp1Tamanho > 5 And ArquivoTemp2Tamanho > 5 Then
                             Try
@@ -81,7 +81,7 @@ Partial Public Class Form1
                                 ' 2.4 s in total), and DoEvents keeps the form responsive while
                                 ' waiting. Continue While restarts the outer loop, so the
                                 ' existence and size checks run again before each retry.
-                                If Delay < 8 Then
+                                If Tentativas < 8 Then
                                     Continue While
                                 Else
                                     Prosseguir = False
@@ -91,16 +91,16 @@ Partial Public Class Form1
                                 End If
                             End Try
                             ' The counter is reset so the second image gets its own 8 attempts.
-                            Delay = 0
+                            Tentativas = 0
                             While True
-                                Delay = Delay + 1
+                                Tentativas = Tentativas + 1
                                 Try
                                     PictureBox2.Image = System.Drawing.Image.FromFile(DirDiretorio.FullName & ArquivoTemp2.ToString())
                                     Exit While
                                 Catch ex As Exception
                                     System.Threading.Thread.Sleep(300)
                                     Application.DoEvents()
-                                    If Delay < 8 Then
+                                    If Tentativas < 8 Then
                                         Continue While
                                     Else
                                         Prosseguir2 = False
@@ -246,9 +246,9 @@ Partial Public Class Form1
                     Catch ex As Exception
                         Return False
                     End Try
-                    Delay = 0
+                    Tentativas = 0
                     While True
-                        Delay = Delay + 1
+                        Tentativas = Tentativas + 1
                         If PictureBox1.Image Is Nothing Or PictureBox2.Image Is Nothing Then
                             Return False
                         End If
@@ -270,7 +270,7 @@ Partial Public Class Form1
                             Application.DoEvents()
                             Exit While
                         Catch ex As Exception
-                            If (Delay < 8) Then
+                            If (Tentativas < 8) Then
                                 Continue While
                             Else
                                 RichTextBoxErros.Text &= "ErroK: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
@@ -347,7 +347,7 @@ Partial Public Class Form1
                                 If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp1 = ArquivoReplace.ToString()
-                                        For Each elemento As Char In s
+                                        For Each elemento As Char In Letras
                                             If interrompe = True Then
                                                 Exit For
                                             End If
@@ -400,7 +400,7 @@ Partial Public Class Form1
                                     ' candidate not present in "repetidos". If every candidate
                                     ' exists, the last one is kept. Setting interrompe stops the
                                     ' search early.
-                                    For Each elemento As Char In s
+                                    For Each elemento As Char In Letras
                                         If interrompe = True Then
                                             Exit For
                                         End If
@@ -436,7 +436,7 @@ Partial Public Class Form1
                                 If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp1 = ArquivoReplace.ToString()
-                                        For Each elemento As Char In s
+                                        For Each elemento As Char In Letras
                                             If interrompe = True Then
                                                 Exit For
                                             End If
@@ -476,7 +476,7 @@ Partial Public Class Form1
                             If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                 Try
                                     ArquivoTemp2 = ArquivoReplace.ToString()
-                                    For Each elemento As Char In s
+                                    For Each elemento As Char In Letras
                                         If interrompe = True Then
                                             Exit For
                                         End If
@@ -522,7 +522,7 @@ Partial Public Class Form1
                                     If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                         Try
                                             ArquivoTemp1 = ArquivoReplace.ToString()
-                                            For Each elemento As Char In s
+                                            For Each elemento As Char In Letras
                                                 If interrompe = True Then
                                                     Exit For
                                                 End If
@@ -571,7 +571,7 @@ Partial Public Class Form1
                                 If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp2 = ArquivoReplace.ToString()
-                                        For Each elemento As Char In s
+                                        For Each elemento As Char In Letras
                                             If interrompe = True Then
                                                 Exit For
                                             End If
@@ -607,7 +607,7 @@ Partial Public Class Form1
                                 If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                     Try
                                         ArquivoTemp2 = ArquivoReplace.ToString()
-                                        For Each elemento As Char In s
+                                        For Each elemento As Char In Letras
                                             If interrompe = True Then
                                                 Exit For
                                             End If
@@ -646,7 +646,7 @@ Partial Public Class Form1
                             If File.Exists(DirDiretorio.FullName & "repetidos\" & ArquivoReplace.ToString()) = True Then
                                 Try
                                     ArquivoTemp2 = ArquivoReplace.ToString()
-                                    For Each elemento As Char In s
+                                    For Each elemento As Char In Letras
                                         If interrompe = True Then
                                             Exit For
                                         End If

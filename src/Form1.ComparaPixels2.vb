@@ -23,13 +23,13 @@ Partial Public Class Form1
             Dim b As Integer = 0
             Dim TempOriginal As String
             Dim TempRepetido As String
-            Dim TempBmp1 As System.IO.FileInfo
+            Dim TempOriginalInfo As System.IO.FileInfo
             Dim TempTam1 As Long
-            Dim TempBmp2 As System.IO.FileInfo
+            Dim TempRepetidoInfo As System.IO.FileInfo
             Dim TempTam2 As Long
-            Dim tentaKariu As Integer
-            Dim o3Compress1 As Boolean
-            Dim o3Compress2 As Boolean
+            Dim Tentativas As Integer
+            Dim Prosseguir As Boolean
+            Dim Prosseguir2 As Boolean
             Try
 
                 Do
@@ -73,19 +73,19 @@ Partial Public Class Form1
 
                 ' Byte sizes of the copies are read once. They drive the undersized-file check and
                 ' break the tie when both images have the same pixel count.
-                TempBmp1 = New System.IO.FileInfo(DirDiretorio.FullName + TempOriginal.ToString)
-                TempTam1 = TempBmp1.Length
-                TempBmp2 = New System.IO.FileInfo(DirDiretorio.FullName + TempRepetido.ToString)
-                TempTam2 = TempBmp2.Length
-                tentaKariu = 0
+                TempOriginalInfo = New System.IO.FileInfo(DirDiretorio.FullName + TempOriginal)
+                TempTam1 = TempOriginalInfo.Length
+                TempRepetidoInfo = New System.IO.FileInfo(DirDiretorio.FullName + TempRepetido)
+                TempTam2 = TempRepetidoInfo.Length
+                Tentativas = 0
 
                 ' Both flags start True; a False marks a file that could not be used.
-                o3Compress1 = True
-                o3Compress2 = True
+                Prosseguir = True
+                Prosseguir2 = True
 
-                tentaKariu = 0
+                Tentativas = 0
                 While True
-                    tentaKariu += 1
+                    Tentativas += 1
                     Try
                         ' Copies of 5 bytes or less are never loaded as images.
                         If System.IO.File.Exists(DirDiretorio.FullName + TempOriginal.ToString) And System.IO.File.Exists(DirDiretorio.FullName + TempRepetido.ToString) And TempTam1 > 5 And TempTam2 > 5 Then
@@ -97,29 +97,29 @@ Partial Public Class Form1
                                 ' re-checks both copies and counts the attempt, giving up after 8.
                                 Threading.Thread.Sleep(300)
                                 System.Windows.Forms.Application.DoEvents()
-                                If tentaKariu < 8 Then
+                                If Tentativas < 8 Then
                                     Continue While
                                 Else
-                                    o3Compress1 = False
+                                    Prosseguir = False
                                     LabelOriginal.Text = "..."
                                     LabelComparar.Text = "..."
                                     Return False
                                 End If
                             End Try
                             ' The counter is reset so the second image gets its own 8 attempts.
-                            tentaKariu = 0
+                            Tentativas = 0
                             While True
-                                tentaKariu += 1
+                                Tentativas += 1
                                 Try
                                     PictureBox2.Image = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString)
                                     Exit While
                                 Catch ex As Exception
                                     Threading.Thread.Sleep(300)
                                     System.Windows.Forms.Application.DoEvents()
-                                    If tentaKariu < 8 Then
+                                    If Tentativas < 8 Then
                                         Continue While
                                     Else
-                                        o3Compress2 = False
+                                        Prosseguir2 = False
                                         LabelOriginal.Text = "..."
                                         LabelComparar.Text = "..."
                                         Return False
@@ -132,7 +132,7 @@ Partial Public Class Form1
                             End If
 
 
-                            If o3Compress1 = False And o3Compress2 = False Then
+                            If Prosseguir = False And Prosseguir2 = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
                                     TotalRemovido += 1
@@ -152,7 +152,7 @@ Partial Public Class Form1
                                 Return False
                             End If
 
-                            If o3Compress1 = False Then
+                            If Prosseguir = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
                                     TotalRemovido += 1
@@ -161,9 +161,9 @@ Partial Public Class Form1
 
                                 End Try
                                 Try
-                                    Dim NomeTemp21 As String
-                                    NomeTemp21 = Replace(ArquivoOriginal.ToString, DirDiretorio.FullName, "", 1, -1, vbBinaryCompare)
-                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp21.ToString)
+                                    Dim NomeTemp1 As String
+                                    NomeTemp1 = Replace(ArquivoOriginal.ToString, DirDiretorio.FullName, "", 1, -1, vbBinaryCompare)
+                                    My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString, NomeTemp1)
                                 Catch ex As Exception
 
                                 End Try
@@ -171,7 +171,7 @@ Partial Public Class Form1
                             End If
 
 
-                            If o3Compress2 = False Then
+                            If Prosseguir2 = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
                                     TotalRemovido += 1
@@ -195,7 +195,7 @@ Partial Public Class Form1
                                 Catch ex As Exception
 
                                 End Try
-                                o3Compress1 = False
+                                Prosseguir = False
                             End If
                             If TempTam2 <= 5 Then
                                 Try
@@ -205,14 +205,14 @@ Partial Public Class Form1
                                 Catch ex As Exception
 
                                 End Try
-                                o3Compress2 = False
+                                Prosseguir2 = False
                             End If
 
 
                             ' Files already deleted above make these deletes throw. The exception
                             ' is swallowed before TotalRemovido is incremented, so each file is
                             ' counted once.
-                            If o3Compress1 = False And o3Compress2 = False Then
+                            If Prosseguir = False And Prosseguir2 = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
                                     TotalRemovido += 1
@@ -231,7 +231,7 @@ Partial Public Class Form1
                             End If
 
 
-                            If o3Compress1 = False Then
+                            If Prosseguir = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoOriginal.ToString)
                                     TotalRemovido += 1
@@ -254,7 +254,7 @@ Partial Public Class Form1
                             End If
 
 
-                            If o3Compress2 = False Then
+                            If Prosseguir2 = False Then
                                 Try
                                     My.Computer.FileSystem.DeleteFile(ArquivoRepetido.ToString)
                                     TotalRemovido += 1
@@ -296,9 +296,9 @@ Partial Public Class Form1
                         Return False
                     End Try
 
-                    tentaKariu = 0
+                    Tentativas = 0
                     While True
-                        tentaKariu += 1
+                        Tentativas += 1
                         ' A failed scale is retried immediately, without a pause. After 8 attempts
                         ' the error is logged as ErroK and the comparison goes on with whatever
                         ' images the boxes hold.
@@ -320,7 +320,7 @@ Partial Public Class Form1
                             System.Windows.Forms.Application.DoEvents()
                             Exit While
                         Catch ex As Exception
-                            If tentaKariu < 8 Then
+                            If Tentativas < 8 Then
                                 Continue While
                             Else
                                 RichTextBoxErros.Text &= "ErroK: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
@@ -373,18 +373,18 @@ Partial Public Class Form1
                         LabelComparar.ForeColor = Color.YellowGreen
                         LabelSemelhanca.ForeColor = Color.YellowGreen
 
-                        Dim TempTemp As String
+                        Dim TempOriginalParado As String
                         ' This third name parks the original while its name is handed to the
                         ' repeat. It uses the same once-per-second wait as the copies.
-                        TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
-                        Do While System.IO.File.Exists(DirDiretorio.FullName + TempTemp)
-                            TempTemp = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
+                        TempOriginalParado = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
+                        Do While System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado)
+                            TempOriginalParado = "Temp3-" & Format(Now, "HH-mm-ss") & ".jpg"
                         Loop
 
                         ' The original has fewer pixels, so the repeat is kept. The original's
-                        ' name must be vacated first, by renaming it to TempTemp, before the
-                        ' repeat can be renamed onto it. Only then is the file in TempTemp deleted
-                        ' or moved to "repetidos".
+                        ' name must be vacated first, by renaming it to TempOriginalParado, before
+                        ' the repeat can be renamed onto it. Only then is the file in
+                        ' TempOriginalParado deleted or moved to "repetidos".
                         If a < b Then
 
 
@@ -392,10 +392,10 @@ Partial Public Class Form1
 
                                 ' Loops until the renamed file appears in DirDiretorio; a failed
                                 ' rename is logged and both files are left as they are.
-                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado)
                                     Try
-                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
-                                        If System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString) Then
+                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempOriginalParado)
+                                        If System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado) Then
                                             Exit Do
                                         End If
                                     Catch ex As Exception
@@ -416,14 +416,13 @@ Partial Public Class Form1
                                     Try
                                         Dim NomeTemp1 As String
                                         NomeTemp1 = NomeTemp.ToString
-                                        Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
-                                        For Each TempLetra In TempAlfabeto
+                                        For Each TempLetra In Letras
                                             If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
                                         Next
-                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempOriginalParado)
                                         TotalRemovido += 1
                                         LabelTotalRemovido.Text = TotalRemovido.ToString
                                     Catch ex As Exception
@@ -431,7 +430,7 @@ Partial Public Class Form1
                                     End Try
                                 Else
                                     Try
-                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                        My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempOriginalParado)
                                         TotalRemovido += 1
                                         LabelTotalRemovido.Text = TotalRemovido.ToString
                                     Catch ex As Exception
@@ -445,10 +444,10 @@ Partial Public Class Form1
                                 Return True
                             End If
 
-                            Do Until System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString)
+                            Do Until System.IO.File.Exists(DirDiretorio.FullName & TempOriginalParado)
                                 Try
-                                    My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
-                                    If System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString) Then
+                                    My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempOriginalParado)
+                                    If System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado) Then
                                         Exit Do
                                     End If
                                 Catch ex As Exception
@@ -466,29 +465,28 @@ Partial Public Class Form1
                                 Try
                                     Dim NomeTemp1 As String
                                     NomeTemp1 = NomeTemp.ToString
-                                    Dim TempAlfabeto As String = s
                                     Dim TempLetra As Char
-                                    ' Picks the first character of s whose suffixed name is free
+                                    ' Picks the first character of Letras whose suffixed name is free
                                     ' in "repetidos"; with the character x, "a.jpg" becomes
                                     ' "ax.jpg". Replace is case-sensitive here, so only a
                                     ' lowercase ".jpg" gets the suffix. If interrompe is set, the
                                     ' search stops with the candidate from the previous pass.
-                                    For Each TempLetra In TempAlfabeto
+                                    For Each TempLetra In Letras
                                         If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString) Then Exit For
                                     Next
-                                    ' The smaller original, parked under TempTemp, is what goes
-                                    ' into "repetidos". If every candidate name was taken,
+                                    ' The smaller original, parked under TempOriginalParado, is what
+                                    ' goes into "repetidos". If every candidate name was taken,
                                     ' NomeTemp1 holds the last one. MoveFile does not overwrite by
                                     ' default, so the move fails and is logged as Erro7.
-                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString)
+                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempOriginalParado, DirDiretorio.FullName & "repetidos\" + NomeTemp1.ToString)
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro7: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                 End Try
                             Else
                                 Try
-                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
+                                    My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempOriginalParado, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
                                 Catch ex As Exception
                                     RichTextBoxErros.Text &= "Erro8: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                 End Try
@@ -519,9 +517,8 @@ Partial Public Class Form1
                                     Try
                                         Dim NomeTemp1 As String
                                         NomeTemp1 = NomeTemp.ToString
-                                        Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
-                                        For Each TempLetra In TempAlfabeto
+                                        For Each TempLetra In Letras
                                             If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
@@ -558,9 +555,8 @@ Partial Public Class Form1
                                 Try
                                     Dim NomeTemp1 As String
                                     NomeTemp1 = NomeTemp.ToString
-                                    Dim TempAlfabeto As String = s
                                     Dim TempLetra As Char
-                                    For Each TempLetra In TempAlfabeto
+                                    For Each TempLetra In Letras
                                         If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
@@ -593,10 +589,10 @@ Partial Public Class Form1
 
                                 If CheckBoxEliminaRepetidas.Checked = True Then
 
-                                    Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                    Do Until System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado)
                                         Try
-                                            My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
-                                            If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
+                                            My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempOriginalParado)
+                                            If System.IO.File.Exists(DirDiretorio.FullName & TempOriginalParado) Then Exit Do
                                         Catch ex As Exception
                                             RichTextBoxErros.Text &= "Erro15: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                             Return True
@@ -612,14 +608,13 @@ Partial Public Class Form1
                                         Try
                                             Dim NomeTemp1 As String
                                             NomeTemp1 = NomeTemp.ToString
-                                            Dim TempAlfabeto As String = s
                                             Dim TempLetra As Char
-                                            For Each TempLetra In TempAlfabeto
+                                            For Each TempLetra In Letras
                                                 If interrompe = True Then Exit For
                                                 NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                                 If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
                                             Next
-                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempTemp.ToString)
+                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName + TempOriginalParado)
                                             TotalRemovido += 1
                                             LabelTotalRemovido.Text = TotalRemovido.ToString
                                         Catch ex As Exception
@@ -627,7 +622,7 @@ Partial Public Class Form1
                                         End Try
                                     Else
                                         Try
-                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName & TempTemp.ToString)
+                                            My.Computer.FileSystem.DeleteFile(DirDiretorio.FullName & TempOriginalParado)
                                             TotalRemovido += 1
                                             LabelTotalRemovido.Text = TotalRemovido.ToString
                                         Catch ex As Exception
@@ -643,10 +638,10 @@ Partial Public Class Form1
                                     Return True
                                 End If
 
-                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempTemp.ToString)
+                                Do Until System.IO.File.Exists(DirDiretorio.FullName + TempOriginalParado)
                                     Try
-                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempTemp.ToString)
-                                        If System.IO.File.Exists(DirDiretorio.FullName & TempTemp.ToString) Then Exit Do
+                                        My.Computer.FileSystem.RenameFile(ArquivoOriginal.ToString, TempOriginalParado)
+                                        If System.IO.File.Exists(DirDiretorio.FullName & TempOriginalParado) Then Exit Do
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro19: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                         Return True
@@ -661,20 +656,19 @@ Partial Public Class Form1
                                     Try
                                         Dim NomeTemp1 As String
                                         NomeTemp1 = NomeTemp.ToString
-                                        Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
-                                        For Each TempLetra In TempAlfabeto
+                                        For Each TempLetra In Letras
                                             If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString) Then Exit For
                                         Next
-                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString)
+                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempOriginalParado, DirDiretorio.FullName + "repetidos\" + NomeTemp1.ToString)
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro21: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                     End Try
                                 Else
                                     Try
-                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempTemp.ToString, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
+                                        My.Computer.FileSystem.MoveFile(DirDiretorio.FullName + TempOriginalParado, DirDiretorio.FullName + "repetidos\" + NomeTemp.ToString)
                                     Catch ex As Exception
                                         RichTextBoxErros.Text &= "Erro22: " & ex.Message & vbNewLine & ex.StackTrace & vbNewLine
                                     End Try
@@ -704,9 +698,8 @@ Partial Public Class Form1
                                     Try
                                         Dim NomeTemp1 As String
                                         NomeTemp1 = NomeTemp.ToString
-                                        Dim TempAlfabeto As String = s
                                         Dim TempLetra As Char
-                                        For Each TempLetra In TempAlfabeto
+                                        For Each TempLetra In Letras
                                             If interrompe = True Then Exit For
                                             NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                             If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For
@@ -744,9 +737,8 @@ Partial Public Class Form1
                                 Try
                                     Dim NomeTemp1 As String
                                     NomeTemp1 = NomeTemp.ToString
-                                    Dim TempAlfabeto As String = s
                                     Dim TempLetra As Char
-                                    For Each TempLetra In TempAlfabeto
+                                    For Each TempLetra In Letras
                                         If interrompe = True Then Exit For
                                         NomeTemp1 = Replace(NomeTemp.ToString, ".jpg", TempLetra.ToString + ".jpg", 1, -1, vbBinaryCompare)
                                         If Not System.IO.File.Exists(DirDiretorio.FullName + "repetidos\" & NomeTemp1.ToString) Then Exit For

@@ -49,8 +49,8 @@ Partial Public Class Form1
                 ElseIf CheckBoxTodasMaiusculas.Checked Then
                     NomeNovo = NomeNovo.ToUpper
                 ElseIf CheckBoxIniciaisMinusculasPraMaiusculas.Checked Then
-                    For Letra As Integer = 0 To y.Length - 1
-                        NomeNovo = Replace(NomeNovo, " " & y(Letra), " " & q(Letra))
+                    For Letra As Integer = 0 To Minusculas.Length - 1
+                        NomeNovo = Replace(NomeNovo, " " & Minusculas(Letra), " " & Maiusculas(Letra))
                     Next
                 End If
                 If NomeNovo <> Arquivo.Name Then RenomeiaTexto(Arquivo.Extension, NomeNovo, Arquivo.Name)

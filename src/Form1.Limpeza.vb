@@ -552,7 +552,7 @@ Partial Public Class Form1
 
             ' interrompe stays set until the next start, so the loops of the later passes stop
             ' too. In this method the flag is checked only here.
-            For Each Letra As Char In u 'A-Z
+            For Each Letra As Char In Acentuadas
                 If interrompe = True Then
                     Exit For
                 End If

@@ -336,8 +336,6 @@ Partial Public Class Form1
     'Identifica as operações a serem feitas ---------------------------------------------------------------
     Sub TurboFaseA()
 
-        Dim RepeteTest As Integer
-
         If RadioButtonAlteraCaixaSim.Checked Then MinusculasMaiusculas()
         ' Each pass runs the whole search. Another pass starts only when repeat is on and the pass
         ' left TotalRenomeado nonzero, so the loop ends once a pass renames nothing.
@@ -404,10 +402,10 @@ Partial Public Class Form1
 
                 LabelFase.Text = "1.2"
 
-                ' Both start out equal. ExpressaoSubstituzinha is overwritten with each filled '?'
+                ' Both start out equal. ExpressaoPreenchida is overwritten with each filled '?'
                 ' candidate, while ExpressaoOriginal stays the template.
                 Dim ExpressaoOriginal As String = TextBoxExpressaoOriginal.Text 'Expressão original é a expressão original...
-                Dim ExpressaoSubstituzinha As String = TextBoxExpressaoOriginal.Text 'expressão substituzinha...
+                Dim ExpressaoPreenchida As String = TextBoxExpressaoOriginal.Text 'expressão com o ? preenchido
                 Dim ContaLista As Integer = 0 'caso repita - conta renomeados - teste
 
                 LabelFase.Text = "1.7"
@@ -435,7 +433,7 @@ Partial Public Class Form1
                     LabelFase.Text = "1.9"
 
                     'somatoria
-                    For Each C In s
+                    For Each C In Letras
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
@@ -443,26 +441,26 @@ Partial Public Class Form1
                         End If
 
                         If ExpressaoOriginal.ToString.Contains("?") Then
-                            ExpressaoSubstituzinha = Replace(ExpressaoOriginal, "?", C.ToString)
+                            ExpressaoPreenchida = Replace(ExpressaoOriginal, "?", C.ToString)
                             If CheckBoxLoopingDigitos1.Checked = True Then
                                 ' TurboFaseB2 and TurboFaseB3 overwrite the counter and width they
                                 ' loop over. The other 10000 and 0 values pass through to
                                 ' RodaNovaExpressaoOriginal unchanged.
-                                TurboFaseB1(ExpressaoSubstituzinha, C, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB1(ExpressaoPreenchida, C, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos2.Checked = True Then
-                                TurboFaseB2(ExpressaoSubstituzinha, C, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB2(ExpressaoPreenchida, C, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos3.Checked = True Then
-                                TurboFaseB3(ExpressaoSubstituzinha, C, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB3(ExpressaoPreenchida, C, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             Else
-                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString
-                                If RTBOfile.ToString.Contains(ExpressaoSubstituzinha.ToString) Or Not RTBOfileAtivo Then
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... existe."
-                                    RodaNovaExpressaoOriginal(ExpressaoSubstituzinha, C, 10000, 10000, 10000)
+                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida
+                                If RTBOfile.ToString.Contains(ExpressaoPreenchida) Or Not RTBOfileAtivo Then
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... existe."
+                                    RodaNovaExpressaoOriginal(ExpressaoPreenchida, C, 10000, 10000, 10000)
                                 Else
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... não existe."
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... não existe."
                                 End If
                                 LabelAndamentodasBuscas.Text = "..."
                             End If
@@ -474,7 +472,7 @@ Partial Public Class Form1
                     LabelFase.Text = "1.10"
 
                     'alfa 3
-                    For Each CA In v
+                    For Each CA In MinusculasEAlgarismos
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
@@ -482,23 +480,23 @@ Partial Public Class Form1
                         End If
 
                         If ExpressaoOriginal.ToString.Contains("?") Then
-                            ExpressaoSubstituzinha = Replace(ExpressaoOriginal, "?", CA.ToString)
+                            ExpressaoPreenchida = Replace(ExpressaoOriginal, "?", CA.ToString)
                             If CheckBoxLoopingDigitos1.Checked = True Then
-                                TurboFaseB1(ExpressaoSubstituzinha, CA, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB1(ExpressaoPreenchida, CA, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos2.Checked = True Then
-                                TurboFaseB2(ExpressaoSubstituzinha, CA, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB2(ExpressaoPreenchida, CA, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos3.Checked = True Then
-                                TurboFaseB3(ExpressaoSubstituzinha, CA, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB3(ExpressaoPreenchida, CA, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             Else
-                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString
-                                If RTBOfile.ToString.Contains(ExpressaoSubstituzinha.ToString) Or Not RTBOfileAtivo Then
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... existe."
-                                    RodaNovaExpressaoOriginal(ExpressaoSubstituzinha, CA, 10000, 10000, 10000)
+                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida
+                                If RTBOfile.ToString.Contains(ExpressaoPreenchida) Or Not RTBOfileAtivo Then
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... existe."
+                                    RodaNovaExpressaoOriginal(ExpressaoPreenchida, CA, 10000, 10000, 10000)
                                 Else
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... não existe."
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... não existe."
                                 End If
                                 LabelAndamentodasBuscas.Text = "..."
                             End If
@@ -511,7 +509,7 @@ Partial Public Class Form1
                     LabelFase.Text = "1.11"
 
                     'alfa 4
-                    For Each CA2 In z
+                    For Each CA2 In Algarismos
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
@@ -519,23 +517,23 @@ Partial Public Class Form1
                         End If
 
                         If ExpressaoOriginal.ToString.Contains("?") Then
-                            ExpressaoSubstituzinha = Replace(ExpressaoOriginal, "?", CA2.ToString)
+                            ExpressaoPreenchida = Replace(ExpressaoOriginal, "?", CA2.ToString)
                             If CheckBoxLoopingDigitos1.Checked = True Then
-                                TurboFaseB1(ExpressaoSubstituzinha, CA2, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB1(ExpressaoPreenchida, CA2, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos2.Checked = True Then
-                                TurboFaseB2(ExpressaoSubstituzinha, CA2, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB2(ExpressaoPreenchida, CA2, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos3.Checked = True Then
-                                TurboFaseB3(ExpressaoSubstituzinha, CA2, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB3(ExpressaoPreenchida, CA2, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             Else
-                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString
-                                If RTBOfile.ToString.Contains(ExpressaoSubstituzinha.ToString) Or Not RTBOfileAtivo Then
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... existe."
-                                    RodaNovaExpressaoOriginal(ExpressaoSubstituzinha, CA2, 10000, 10000, 10000)
+                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida
+                                If RTBOfile.ToString.Contains(ExpressaoPreenchida) Or Not RTBOfileAtivo Then
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... existe."
+                                    RodaNovaExpressaoOriginal(ExpressaoPreenchida, CA2, 10000, 10000, 10000)
                                 Else
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... não existe."
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... não existe."
                                 End If
                                 LabelAndamentodasBuscas.Text = "..."
                             End If
@@ -548,7 +546,7 @@ Partial Public Class Form1
                     LabelFase.Text = "1.12"
 
                     'alfa ultim
-                    For Each CA3 In y
+                    For Each CA3 In Minusculas
 
                         Application.DoEvents()
                         If interrompe = True Then 'stop
@@ -556,23 +554,23 @@ Partial Public Class Form1
                         End If
 
                         If ExpressaoOriginal.ToString.Contains("?") Then
-                            ExpressaoSubstituzinha = Replace(ExpressaoOriginal, "?", CA3.ToString)
+                            ExpressaoPreenchida = Replace(ExpressaoOriginal, "?", CA3.ToString)
                             If CheckBoxLoopingDigitos1.Checked = True Then
-                                TurboFaseB1(ExpressaoSubstituzinha, CA3, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB1(ExpressaoPreenchida, CA3, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos2.Checked = True Then
-                                TurboFaseB2(ExpressaoSubstituzinha, CA3, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB2(ExpressaoPreenchida, CA3, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             ElseIf CheckBoxLoopingDigitos3.Checked = True Then
-                                TurboFaseB3(ExpressaoSubstituzinha, CA3, 10000, 10000, 10000, 0, 0, 0)
+                                TurboFaseB3(ExpressaoPreenchida, CA3, 10000, 10000, 10000, 0, 0, 0)
                                 LabelAndamentodasBuscas.Text = "..."
                             Else
-                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString
-                                If RTBOfile.ToString.Contains(ExpressaoSubstituzinha.ToString) Or Not RTBOfileAtivo Then
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... existe."
-                                    RodaNovaExpressaoOriginal(ExpressaoSubstituzinha, CA3, 10000, 10000, 10000)
+                                LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida
+                                If RTBOfile.ToString.Contains(ExpressaoPreenchida) Or Not RTBOfileAtivo Then
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... existe."
+                                    RodaNovaExpressaoOriginal(ExpressaoPreenchida, CA3, 10000, 10000, 10000)
                                 Else
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoSubstituzinha.ToString & "... não existe."
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & ExpressaoPreenchida & "... não existe."
                                 End If
                                 LabelAndamentodasBuscas.Text = "..."
                             End If
@@ -610,21 +608,21 @@ Partial Public Class Form1
                         ' The path is the current working directory, which need not be the
                         ' program's folder. With no file, the pass does nothing.
                         If File.Exists(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt") = True Then
-                            Dim reader3 As StreamReader
-                            Dim line3 As String
-                            line3 = " "
-                            reader3 = New StreamReader(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt")
-                            Using reader3
+                            Dim LeitorDaLista As StreamReader
+                            Dim LinhaDaLista As String
+                            LinhaDaLista = " "
+                            LeitorDaLista = New StreamReader(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt")
+                            Using LeitorDaLista
                                 ' ReadLine already drops line endings. Replace returns Nothing for an
                                 ' empty string, so blank lines are read past here; otherwise the first
                                 ' one would end the While just as the end of the file does.
-                                Do : line3 = reader3.ReadLine() : Loop While line3 = "" And Not reader3.EndOfStream
-                                line3 = Replace(line3, vbNewLine, "")
-                                line3 = Replace(line3, vbCr, "")
+                                Do : LinhaDaLista = LeitorDaLista.ReadLine() : Loop While LinhaDaLista = "" And Not LeitorDaLista.EndOfStream
+                                LinhaDaLista = Replace(LinhaDaLista, vbNewLine, "")
+                                LinhaDaLista = Replace(LinhaDaLista, vbCr, "")
                                 ContaLista = 0
                                 Dim TotalLista As Integer = File.ReadAllLines(My.Computer.FileSystem.CurrentDirectory & "\_lista.txt").Count(Function(Linha) Linha <> "")
                                 ProgressBar1.Value = 0
-                                While Not line3 Is Nothing
+                                While Not LinhaDaLista Is Nothing
                                     ContaLista += 1
                                     ProgressBar1.Maximum = 100
                                     ' "/" is floating division and the result is rounded into the
@@ -634,26 +632,26 @@ Partial Public Class Form1
                                     ChangeProgBarColor(ProgressBar1, ProgressBarColor.Green)
                                     LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
                                     LabelContagem.Text = ContaLista.ToString & " / " & TotalLista.ToString
-                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString
+                                    LabelAndamentodasBuscas.Text = "...verificando existência de " & LinhaDaLista
                                     ' The textbox ends up holding the last line read. A repeat pass
                                     ' reads it back at the top of the Do and uses it for the checkbox
                                     ' tests.
-                                    TextBoxExpressaoOriginal.Text = line3.ToString
-                                    If RTBOfile.ToString.Contains(line3.ToString) Or Not RTBOfileAtivo Then
-                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... existe."
-                                        RodaNovaExpressaoOriginal(line3.ToString, "1", 10000, 10000, 10000)
+                                    TextBoxExpressaoOriginal.Text = LinhaDaLista
+                                    If RTBOfile.ToString.Contains(LinhaDaLista) Or Not RTBOfileAtivo Then
+                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & LinhaDaLista & "... existe."
+                                        RodaNovaExpressaoOriginal(LinhaDaLista, "1", 10000, 10000, 10000)
                                     Else
-                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & line3.ToString & "... não existe."
+                                        LabelAndamentodasBuscas.Text = "...verificando existência de " & LinhaDaLista & "... não existe."
                                     End If
                                     LabelAndamentodasBuscas.Text = "..."
-                                    Do : line3 = reader3.ReadLine() : Loop While line3 = "" And Not reader3.EndOfStream
-                                    line3 = Replace(line3, vbNewLine, "")
-                                    line3 = Replace(line3, vbCr, "")
+                                    Do : LinhaDaLista = LeitorDaLista.ReadLine() : Loop While LinhaDaLista = "" And Not LeitorDaLista.EndOfStream
+                                    LinhaDaLista = Replace(LinhaDaLista, vbNewLine, "")
+                                    LinhaDaLista = Replace(LinhaDaLista, vbCr, "")
                                 End While
                                 ProgressBar1.Value = 0
                                 LabelPercentualBarra.Text = ProgressBar1.Value.ToString & " %"
                             End Using
-                            line3 = Nothing
+                            LinhaDaLista = Nothing
                         End If
 
                     Else
