@@ -298,11 +298,11 @@ Partial Public Class Form1
                     ' ContagemB/ContagemC are under 0.05, using floating-point division. If
                     ' ContagemC is zero the ratios become Infinity or NaN, both comparisons fail,
                     ' and the pair goes to the different-files branch.
-                    If (CInt(ContagemA.ToString()) / CInt(ContagemC.ToString()) < 0.05 And CInt(ContagemB.ToString()) / CInt(ContagemC.ToString()) < 0.05) Then
+                    If (ContagemA / ContagemC < 0.05 And ContagemB / ContagemC < 0.05) Then
                         ' By operator precedence only the B term is halved: 100 - (A/C + (B/C)/2)
                         ' * 100. Example: A = 20, B = 20, C = 1000 gives 100 - (0.02 + 0.01) * 100
                         ' = 97. The Double result is rounded when it is stored in the Integer.
-                        MatchConfidence = 100 - (CInt(ContagemA.ToString()) / CInt(ContagemC.ToString()) + CInt(ContagemB.ToString()) / CInt(ContagemC.ToString()) / 2) * 100
+                        MatchConfidence = 100 - (ContagemA / ContagemC + ContagemB / ContagemC / 2) * 100
                         LabelSemelhanca.Text = "Arquivos idênticos -> " & MatchConfidence.ToString() & "% de semelhança"
                         LabelPercent.Text = MatchConfidence.ToString() & "%"
                         LabelPercent.ForeColor = Color.Chartreuse
@@ -676,12 +676,12 @@ Partial Public Class Form1
                             ' For different files, MatchConfidence is the smaller of A + B and C
                             ' as a percentage of the larger. Example: A + B = 300 with C = 1000
                             ' gives 30; A + B = 1000 with C = 250 gives 25. When both are zero,
-                            ' 0/0 is NaN and CInt raises an exception, so the error is logged as
-                            ' Erro29 and the labels keep their previous text.
-                            If (CInt(ContagemC.ToString()) > CInt(ContagemA.ToString()) + CInt(ContagemB.ToString())) Then
-                                MatchConfidence = CInt(CInt(ContagemA.ToString()) + CInt(ContagemB.ToString())) / CInt(ContagemC.ToString()) * 100
+                            ' 0/0 is NaN and storing it as an Integer throws, so the error is
+                            ' logged as Erro29 and the labels keep their previous text.
+                            If (ContagemC > ContagemA + ContagemB) Then
+                                MatchConfidence = (ContagemA + ContagemB) / ContagemC * 100
                             Else
-                                MatchConfidence = CInt(ContagemC.ToString()) / CInt(CInt(ContagemA.ToString()) + CInt(ContagemB.ToString())) * 100
+                                MatchConfidence = ContagemC / (ContagemA + ContagemB) * 100
                             End If
                             LabelSemelhanca.Text = "Arquivos diferentes -> " & MatchConfidence.ToString() & "% de semelhança"
                             LabelSemelhanca.ForeColor = Color.DodgerBlue

@@ -332,10 +332,9 @@ Partial Public Class Form1
                     Cursor = Cursors.WaitCursor
 
                     Try
-                        ' ContagemA, ContagemB and ContagemC are read right after this call and
-                        ' converted with CInt, so each must convert to an integer at that point.
-                        ' Any exception here ends the method with False.
-                        Diff1((ConvertToARGB(CType(PictureBox1.Image, Bitmap))), (ConvertToARGB(CType(PictureBox2.Image, Bitmap))))
+                        ' ContagemA, ContagemB and ContagemC are read right after this call. Any
+                        ' exception here ends the method with False.
+                        Diff1(ConvertToARGB(PictureBox1.Image), ConvertToARGB(PictureBox2.Image))
                     Catch
                         Cursor = Cursors.Default
                         Return False
@@ -357,12 +356,12 @@ Partial Public Class Form1
                     ' ContagemC. With ContagemC at zero the divisions give Infinity or NaN instead
                     ' of throwing, every comparison is False, and the pair goes to the "different"
                     ' branch.
-                    If CInt(ContagemA.ToString) / CInt(ContagemC.ToString) < 0.05 And CInt(ContagemB.ToString) / CInt(ContagemC.ToString) < 0.05 Then
+                    If ContagemA / ContagemC < 0.05 And ContagemB / ContagemC < 0.05 Then
 
                         ' Division binds tighter than addition, so only the second ratio is
                         ' halved. With ContagemA=300, ContagemB=200 and ContagemC=10000 this is
                         ' 100 - (0.03 + 0.02 / 2) * 100 = 96.
-                        Percentagem = 100 - ((CInt(ContagemA.ToString) / CInt(ContagemC.ToString) + CInt(ContagemB.ToString) / CInt(ContagemC.ToString) / 2) * 100)
+                        Percentagem = 100 - ((ContagemA / ContagemC + ContagemB / ContagemC / 2) * 100)
 
 
                         LabelSemelhanca.Text = "Arquivos idênticos -> " + Percentagem.ToString + "% de semelhança"
@@ -769,10 +768,10 @@ Partial Public Class Form1
                             ' 100. For example, ContagemA+ContagemB=2000 and ContagemC=10000 give
                             ' 20. If all three counts are zero, 0/0 is NaN, converting it to
                             ' Integer throws, and Erro29 is logged.
-                            If CInt(ContagemC.ToString) > CInt(ContagemA.ToString) + CInt(ContagemB.ToString) Then
-                                Percentagem = ((CInt(ContagemA.ToString) + CInt(ContagemB.ToString)) / CInt(ContagemC.ToString)) * 100
+                            If ContagemC > ContagemA + ContagemB Then
+                                Percentagem = ((ContagemA + ContagemB) / ContagemC) * 100
                             Else
-                                Percentagem = (CInt(ContagemC.ToString) / (CInt(ContagemA.ToString) + CInt(ContagemB.ToString))) * 100
+                                Percentagem = (ContagemC / (ContagemA + ContagemB)) * 100
                             End If
                             LabelSemelhanca.Text = "Arquivos diferentes -> " + Percentagem.ToString + "% de semelhança"
                             LabelSemelhanca.ForeColor = Color.DodgerBlue
