@@ -19,8 +19,8 @@ Partial Public Class Form1
         ' If either file is missing, nothing is copied or compared and the method goes straight to
         ' the end.
         If System.IO.File.Exists(ArquivoOriginal) And System.IO.File.Exists(ArquivoRepetido) Then
-            Dim a As Integer = 0
-            Dim b As Integer = 0
+            Dim TotalPixelsOriginal As Integer = 0
+            Dim TotalPixelsRepetido As Integer = 0
             Dim TempOriginal As String
             Dim TempRepetido As String
             Dim TempOriginalInfo As System.IO.FileInfo
@@ -283,14 +283,14 @@ Partial Public Class Form1
                         ' Integer, so an image above Integer.MaxValue pixels throws and the method
                         ' returns False.
                         Using Medida As Image = Image.FromFile(DirDiretorio.FullName + TempOriginal.ToString)
-                            a = Medida.Width * Medida.Height
+                            TotalPixelsOriginal = Medida.Width * Medida.Height
                         End Using
                     Catch ex As Exception
                         Return False
                     End Try
                     Try
                         Using Medida As Image = Image.FromFile(DirDiretorio.FullName + TempRepetido.ToString)
-                            b = Medida.Width * Medida.Height
+                            TotalPixelsRepetido = Medida.Width * Medida.Height
                         End Using
                     Catch ex As Exception
                         Return False
@@ -384,7 +384,7 @@ Partial Public Class Form1
                         ' name must be vacated first, by renaming it to TempOriginalParado, before
                         ' the repeat can be renamed onto it. Only then is the file in
                         ' TempOriginalParado deleted or moved to "repetidos".
-                        If a < b Then
+                        If TotalPixelsOriginal < TotalPixelsRepetido Then
 
 
                             If CheckBoxEliminaRepetidas.Checked = True Then
@@ -502,7 +502,7 @@ Partial Public Class Form1
 
                         ' The repeat has fewer pixels, so the original stays in place and no
                         ' rename is needed. Only the repeat is deleted or moved.
-                        If b < a Then
+                        If TotalPixelsRepetido < TotalPixelsOriginal Then
 
                             If CheckBoxEliminaRepetidas.Checked = True Then
 
@@ -583,7 +583,7 @@ Partial Public Class Form1
                         ' With equal pixel counts, the byte sizes of the copies decide. Only a
                         ' strictly larger repeat takes the original's place. Equal sizes fall
                         ' through to the code below, which drops the repeat.
-                        If b = a Then
+                        If TotalPixelsRepetido = TotalPixelsOriginal Then
                             If TempTam1 < TempTam2 Then 'a<b  !!!! Atenção é o contrário
 
                                 If CheckBoxEliminaRepetidas.Checked = True Then
@@ -684,7 +684,7 @@ Partial Public Class Form1
 
                             ' Reached when the repeat's copy is not larger than the original's.
                             ' The original keeps its name untouched, and the repeat is deleted or
-                            ' moved as in the b < a case.
+                            ' moved as in the case where the repeat has fewer pixels.
                             If CheckBoxEliminaRepetidas.Checked = True Then
 
                                 Try

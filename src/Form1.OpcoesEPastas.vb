@@ -18,7 +18,7 @@ Partial Public Class Form1
         Try
 
             ProgressBar1.Value = 0
-            For D = 0 To oFileInfoCollection.Length - 1 Step +1
+            For IndiceC4names = 0 To oFileInfoCollection.Length - 1 Step +1
 
                 ' ---- desativar pela interrupção pelo botão ------------------------------------------------------------------------------
                 Application.DoEvents()
@@ -26,12 +26,12 @@ Partial Public Class Form1
                     Exit For
                 End If
 
-                ' Maximum is the last index, so Value = D reaches it on the last file; one file
-                ' gives Maximum 0.
+                ' Maximum is the last index, so Value = IndiceC4names reaches it on the last file;
+                ' one file gives Maximum 0.
                 ProgressBar1.Maximum = oFileInfoCollection.Length - 1
-                ProgressBar1.Value = D
+                ProgressBar1.Value = IndiceC4names
 
-                oFileInfo = oFileInfoCollection.GetValue(D)
+                oFileInfo = oFileInfoCollection.GetValue(IndiceC4names)
 
                 ' DirDiretorio was built from a path ending in "\", which FullName keeps, so plain
                 ' concatenation gives a full file path.
@@ -85,7 +85,7 @@ Partial Public Class Form1
                     End Try
                 End If
 
-            Next D
+            Next IndiceC4names
 
             oFileInfoCollection = Nothing
             ProgressBar1.Value = 0

@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' Integer fields start at 0, so the totals below need no reset before the first run, but they
     ''' keep their values between runs until code sets them again.
     ''' </summary>
-    Dim D As Integer
+    Dim IndiceC4names As Integer
     ''' <summary>
     ''' Single keeps about seven significant digits, so a quotient such as 1920 / 1080 is stored as
     ''' about 1.777778.
