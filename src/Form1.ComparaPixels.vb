@@ -706,7 +706,7 @@ Partial Public Class Form1
                             Dim CorrigeNumeracao3 As Integer = 0
                             Dim Corrigido As Boolean = False
                             For ContadorNumero = 1 To 500
-                                If ArquivoOriginal.ToString().Contains("-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg") Then
+                                If ArquivoOriginal.Contains("-" & ContadorNumero.ToString().PadLeft(3, "0") & "-ptbr.jpg") Then
                                     CorrigeNumeracao0 = ContadorNumero - 1
                                     CorrigeNumeracao1 = ContadorNumero - 2
                                     CorrigeNumeracao2 = ContadorNumero + 1
@@ -716,19 +716,19 @@ Partial Public Class Form1
                                     ' below zero. The +2 neighbour reaches at most "502", so three
                                     ' padded digits always suffice.
                                     If CorrigeNumeracao0 >= 0 Then
-                                        ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg", "-" & CorrigeNumeracao0.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg")
+                                        ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-ptbr.jpg", "-" & CorrigeNumeracao0.ToString().PadLeft(3, "0") & "-ptbr.jpg")
                                         Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                         If Corrigido Then Return True
                                     End If
-                                    ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg", "-" & CorrigeNumeracao2.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg")
+                                    ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-ptbr.jpg", "-" & CorrigeNumeracao2.ToString().PadLeft(3, "0") & "-ptbr.jpg")
                                     Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                     If Corrigido Then Return True
                                     If CorrigeNumeracao1 >= 0 Then
-                                        ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg", "-" & CorrigeNumeracao1.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg")
+                                        ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-ptbr.jpg", "-" & CorrigeNumeracao1.ToString().PadLeft(3, "0") & "-ptbr.jpg")
                                         Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                         If Corrigido Then Return True
                                     End If
-                                    ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg", "-" & CorrigeNumeracao3.ToString().PadLeft(3, "0").ToString() & "-ptbr.jpg")
+                                    ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-ptbr.jpg", "-" & CorrigeNumeracao3.ToString().PadLeft(3, "0") & "-ptbr.jpg")
                                     Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                     If Corrigido Then Return True
                                     ' When no neighbour matched, the repeated file is renamed to
@@ -743,7 +743,7 @@ Partial Public Class Form1
                                             If interrompe = True Then
                                                 Exit For
                                             End If
-                                            ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")
+                                            ArquivoTemp2 = Replace(ArquivoReplace, ".jpg", "-" & Index.ToString().PadLeft(4, "0") & ".jpg")
                                             If (File.Exists(DirDiretorio.FullName & ArquivoTemp2)) = False Then Exit For
                                         Next
                                         My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString(), ArquivoTemp2.ToString())
@@ -754,25 +754,25 @@ Partial Public Class Form1
                                     PictureBox2.Image = Nothing
                                     Return True
                                 End If
-                                If ArquivoOriginal.ToString().Contains("-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-usa.jpg") Then
+                                If ArquivoOriginal.Contains("-" & ContadorNumero.ToString().PadLeft(3, "0") & "-usa.jpg") Then
                                     CorrigeNumeracao0 = ContadorNumero - 1
                                     CorrigeNumeracao1 = ContadorNumero - 2
                                     CorrigeNumeracao2 = ContadorNumero + 1
                                     CorrigeNumeracao3 = ContadorNumero + 2
                                     If CorrigeNumeracao0 >= 0 Then
-                                        ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-usa.jpg", "-" & CorrigeNumeracao0.ToString().PadLeft(3, "0").ToString() & "-usa.jpg")
+                                        ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-usa.jpg", "-" & CorrigeNumeracao0.ToString().PadLeft(3, "0") & "-usa.jpg")
                                         Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                         If Corrigido Then Return True
                                     End If
-                                    ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-usa.jpg", "-" & CorrigeNumeracao2.ToString().PadLeft(3, "0").ToString() & "-usa.jpg")
+                                    ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-usa.jpg", "-" & CorrigeNumeracao2.ToString().PadLeft(3, "0") & "-usa.jpg")
                                     Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                     If Corrigido Then Return True
                                     If CorrigeNumeracao1 >= 0 Then
-                                        ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-usa.jpg", "-" & CorrigeNumeracao1.ToString().PadLeft(3, "0").ToString() & "-usa.jpg")
+                                        ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-usa.jpg", "-" & CorrigeNumeracao1.ToString().PadLeft(3, "0") & "-usa.jpg")
                                         Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                         If Corrigido Then Return True
                                     End If
-                                    ArquivoCorrompido = Replace(ArquivoOriginal.ToString(), "-" & ContadorNumero.ToString().PadLeft(3, "0").ToString() & "-usa.jpg", "-" & CorrigeNumeracao3.ToString().PadLeft(3, "0").ToString() & "-usa.jpg")
+                                    ArquivoCorrompido = Replace(ArquivoOriginal, "-" & ContadorNumero.ToString().PadLeft(3, "0") & "-usa.jpg", "-" & CorrigeNumeracao3.ToString().PadLeft(3, "0") & "-usa.jpg")
                                     Corrigido = ComparaPixels2(ArquivoCorrompido, ArquivoRepetido)
                                     If Corrigido Then Return True
                                     Try
@@ -781,7 +781,7 @@ Partial Public Class Form1
                                             If interrompe = True Then
                                                 Exit For
                                             End If
-                                            ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")
+                                            ArquivoTemp2 = Replace(ArquivoReplace, ".jpg", "-" & Index.ToString().PadLeft(4, "0") & ".jpg")
                                             If (File.Exists(DirDiretorio.FullName & ArquivoTemp2)) = False Then Exit For
                                         Next
                                         My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString(), ArquivoTemp2.ToString())
@@ -803,7 +803,7 @@ Partial Public Class Form1
                                     If interrompe = True Then
                                         Exit For
                                     End If
-                                    ArquivoTemp2 = Replace(ArquivoReplace.ToString(), ".jpg", "-" & Index.ToString().PadLeft(4, "0").ToString() & ".jpg")
+                                    ArquivoTemp2 = Replace(ArquivoReplace, ".jpg", "-" & Index.ToString().PadLeft(4, "0") & ".jpg")
                                     If (File.Exists(DirDiretorio.FullName & ArquivoTemp2)) = False Then Exit For
                                 Next
                                 My.Computer.FileSystem.RenameFile(ArquivoRepetido.ToString(), ArquivoTemp2.ToString())

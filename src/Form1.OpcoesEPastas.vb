@@ -309,7 +309,7 @@ Partial Public Class Form1
                     ' whose path contains this text, ignoring case. FezApartir then stays True, so
                     ' every later folder runs too, in the order GetDirectories returns them.
                     If TextBoxApartir.Text <> "\" Then
-                        If DirDiretorio.ToString.ToUpper.Contains(TextBoxApartir.Text.ToString.ToUpper) Then
+                        If DirDiretorio.ToString.ToUpper.Contains(TextBoxApartir.Text.ToUpper) Then
                             FezApartir = True
                         End If
 
@@ -327,9 +327,9 @@ Partial Public Class Form1
                         ' A folder is listed again only when it differs from the last one listed.
                         ' DiretorioAtual must already hold a string, since ToString on Nothing
                         ' throws and the Catch then ends the run.
-                        If DiretorioAtual.ToString <> Label44.Text.ToString Then
+                        If DiretorioAtual.ToString <> Label44.Text Then
                             LabelFase.Text = "1.3"
-                            DiretorioAtual = Label44.Text.ToString
+                            DiretorioAtual = Label44.Text
                             NumeroFiles = 0
                             ' Extensao must be set; the pattern is "*" plus it, e.g. ".mp3" gives
                             ' "*.mp3".
@@ -418,9 +418,9 @@ PulaPasta:
             End If
 
             If RTBOfileAtivo = True Then
-                If DiretorioAtual.ToString <> Label44.Text.ToString Then
+                If DiretorioAtual.ToString <> Label44.Text Then
                     LabelFase.Text = "1.3"
-                    DiretorioAtual = Label44.Text.ToString
+                    DiretorioAtual = Label44.Text
                     NumeroFiles = 0
                     oFileInfoCollectionX = DirDiretorio.GetFiles("*" & Extensao.ToString)
                     If oFileInfoCollectionX.Length >= 1 Then

@@ -160,7 +160,7 @@ Partial Public Class Form1
                                 ' "tela-007-ptbr.jpg" matches on pass 7 ("007"). PadLeft never
                                 ' truncates, so pass 1000 looks for "-1000-". Numbers above 1000,
                                 ' and "000", never match as the current number.
-                                If NovoNome.ToString.Contains("-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg") = True Then
+                                If NovoNome.Contains("-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg") = True Then
                                     ' The English counterpart differs only in the suffix:
                                     ' "tela-007-ptbr.jpg" pairs with "tela-007-usa.jpg".
                                     NomeNovoComUSA = Replace(NovoNome.ToString, "-ptbr.jpg", "-usa.jpg")
@@ -220,7 +220,7 @@ Partial Public Class Form1
                                                 ' This swaps only the "-NNN-ptbr.jpg" segment. On
                                                 ' pass 7 with offset -1, "tela-007-ptbr.jpg" becomes
                                                 ' "tela-006-ptbr.jpg".
-                                                Dim NomeNovoNumeracaoCorrigidaMenosUm As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosUm.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosUm As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosUm.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
 
                                                 ' This builds the counterpart, here
                                                 ' "tela-006-usa.jpg". A probe only runs when that
@@ -245,7 +245,7 @@ Partial Public Class Form1
 
                                             ' The +1 probe runs after the -1 probe, so when both
                                             ' would match, the lower number wins.
-                                            Dim NomeNovoNumeracaoCorrigida As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais1.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigida As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais1.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
 
                                             Dim NomeNovoComUSANumeracaoCorrigida As String = Replace(NomeNovoNumeracaoCorrigida.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigida.ToString) = True Then
@@ -260,7 +260,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosDois >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosDois As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosDois.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosDois As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosDois.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosDois As String = Replace(NomeNovoNumeracaoCorrigidaMenosDois.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosDois.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -274,7 +274,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisDois As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais2.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisDois As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais2.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisDois As String = Replace(NomeNovoNumeracaoCorrigidaMaisDois.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisDois.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -288,7 +288,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosTres >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosTres As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosTres.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosTres As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosTres.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosTres As String = Replace(NomeNovoNumeracaoCorrigidaMenosTres.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosTres.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -302,7 +302,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisTres As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais3.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisTres As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais3.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisTres As String = Replace(NomeNovoNumeracaoCorrigidaMaisTres.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisTres.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -316,7 +316,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosQuatro >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosQuatro As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosQuatro.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosQuatro As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosQuatro.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosQuatro As String = Replace(NomeNovoNumeracaoCorrigidaMenosQuatro.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosQuatro.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -330,7 +330,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisQuatro As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais4.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisQuatro As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais4.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisQuatro As String = Replace(NomeNovoNumeracaoCorrigidaMaisQuatro.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisQuatro.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -344,7 +344,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosCinco >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosCinco As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosCinco.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosCinco As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosCinco.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosCinco As String = Replace(NomeNovoNumeracaoCorrigidaMenosCinco.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosCinco.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -358,7 +358,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisCinco As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais5.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisCinco As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais5.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisCinco As String = Replace(NomeNovoNumeracaoCorrigidaMaisCinco.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisCinco.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -372,7 +372,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosSeis >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosSeis As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosSeis.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosSeis As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosSeis.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosSeis As String = Replace(NomeNovoNumeracaoCorrigidaMenosSeis.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosSeis.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -386,7 +386,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisSeis As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais6.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisSeis As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais6.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisSeis As String = Replace(NomeNovoNumeracaoCorrigidaMaisSeis.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisSeis.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -400,7 +400,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosSete >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosSete As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosSete.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosSete As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosSete.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosSete As String = Replace(NomeNovoNumeracaoCorrigidaMenosSete.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosSete.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -414,7 +414,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisSete As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais7.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisSete As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais7.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisSete As String = Replace(NomeNovoNumeracaoCorrigidaMaisSete.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisSete.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -428,7 +428,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosOito >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosOito As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosOito.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosOito As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosOito.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosOito As String = Replace(NomeNovoNumeracaoCorrigidaMenosOito.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosOito.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -442,7 +442,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisOito As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais8.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisOito As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais8.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisOito As String = Replace(NomeNovoNumeracaoCorrigidaMaisOito.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisOito.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -456,7 +456,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosNove >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosNove As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosNove.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosNove As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosNove.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosNove As String = Replace(NomeNovoNumeracaoCorrigidaMenosNove.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosNove.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -470,7 +470,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisNove As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais9.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisNove As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais9.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisNove As String = Replace(NomeNovoNumeracaoCorrigidaMaisNove.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisNove.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -484,7 +484,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosDez >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosDez As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMenosDez.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosDez As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMenosDez.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                                 Dim NomeNovoComUSANumeracaoCorrigidaMenosDez As String = Replace(NomeNovoNumeracaoCorrigidaMenosDez.ToString, "-ptbr.jpg", "-usa.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMenosDez.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -503,7 +503,7 @@ Partial Public Class Form1
                                             ' single numbered suffix again. It ends in the
                                             ' pass-1000 branch below, which renames the file to
                                             ' NovoNome unchanged.
-                                            Dim NomeNovoNumeracaoCorrigidaMaisDez As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg", "-" & NumeroMais10.ToString.PadLeft(3, "0"c).ToString & "-ptbr.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisDez As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-ptbr.jpg", "-" & NumeroMais10.ToString.PadLeft(3, "0"c) & "-ptbr.jpg")
                                             Dim NomeNovoComUSANumeracaoCorrigidaMaisDez As String = Replace(NomeNovoNumeracaoCorrigidaMaisDez.ToString, "-ptbr.jpg", "-usa.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComUSANumeracaoCorrigidaMaisDez.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -561,7 +561,7 @@ Partial Public Class Form1
                                 ' This mirrors the ptbr search for English names, but neighbours
                                 ' are probed only up to ±4. For pass 2 the order is 001, 003, 000,
                                 ' 004, 005, 006.
-                                If NovoNome.ToString.Contains("-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg") = True Then
+                                If NovoNome.Contains("-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg") = True Then
                                     ' This pairs "tela-007-usa.jpg" with "tela-007-ptbr.jpg". The
                                     ' counterpart is passed first to ComparaPixels3, as in the
                                     ' ptbr search.
@@ -595,7 +595,7 @@ Partial Public Class Form1
                                                 ' On pass 7 with offset -1, "tela-007-usa.jpg"
                                                 ' becomes "tela-006-usa.jpg", and its counterpart is
                                                 ' "tela-006-ptbr.jpg".
-                                                Dim NomeNovoNumeracaoCorrigidaMenosUm As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMenosUm.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosUm As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMenosUm.ToString.PadLeft(3, "0"c) & "-usa.jpg")
 
                                                 Dim NomeNovoComPTBRNumeracaoCorrigidaMenosUm As String = Replace(NomeNovoNumeracaoCorrigidaMenosUm.ToString, "-usa.jpg", "-ptbr.jpg")
 
@@ -617,7 +617,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
 
-                                            Dim NomeNovoNumeracaoCorrigida As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMais1.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                            Dim NomeNovoNumeracaoCorrigida As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMais1.ToString.PadLeft(3, "0"c) & "-usa.jpg")
 
                                             Dim NomeNovoComPTBRNumeracaoCorrigida As String = Replace(NomeNovoNumeracaoCorrigida.ToString, "-usa.jpg", "-ptbr.jpg")
 
@@ -633,7 +633,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosDois >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosDois As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMenosDois.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosDois As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMenosDois.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                                 Dim NomeNovoComPTBRNumeracaoCorrigidaMenosDois As String = Replace(NomeNovoNumeracaoCorrigidaMenosDois.ToString, "-usa.jpg", "-ptbr.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMenosDois.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -647,7 +647,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisDois As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMais2.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisDois As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMais2.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                             Dim NomeNovoComPTBRNumeracaoCorrigidaMaisDois As String = Replace(NomeNovoNumeracaoCorrigidaMaisDois.ToString, "-usa.jpg", "-ptbr.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMaisDois.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -661,7 +661,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosTres >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosTres As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMenosTres.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosTres As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMenosTres.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                                 Dim NomeNovoComPTBRNumeracaoCorrigidaMenosTres As String = Replace(NomeNovoNumeracaoCorrigidaMenosTres.ToString, "-usa.jpg", "-ptbr.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMenosTres.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -675,7 +675,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisTres As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMais3.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisTres As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMais3.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                             Dim NomeNovoComPTBRNumeracaoCorrigidaMaisTres As String = Replace(NomeNovoNumeracaoCorrigidaMaisTres.ToString, "-usa.jpg", "-ptbr.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMaisTres.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)
@@ -689,7 +689,7 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             If NumeroMenosQuatro >= 0 Then
-                                                Dim NomeNovoNumeracaoCorrigidaMenosQuatro As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMenosQuatro.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                                Dim NomeNovoNumeracaoCorrigidaMenosQuatro As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMenosQuatro.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                                 Dim NomeNovoComPTBRNumeracaoCorrigidaMenosQuatro As String = Replace(NomeNovoNumeracaoCorrigidaMenosQuatro.ToString, "-usa.jpg", "-ptbr.jpg")
                                                 If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMenosQuatro.ToString) = True Then
                                                     Me.Size = New System.Drawing.Size(1128, 764)
@@ -703,7 +703,7 @@ Partial Public Class Form1
                                                     End If
                                                 End If
                                             End If
-                                            Dim NomeNovoNumeracaoCorrigidaMaisQuatro As String = Replace(NovoNome.ToString, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg", "-" & NumeroMais4.ToString.PadLeft(3, "0"c).ToString & "-usa.jpg")
+                                            Dim NomeNovoNumeracaoCorrigidaMaisQuatro As String = Replace(NovoNome, "-" & BUSCARRENAME.ToString.PadLeft(3, "0"c) & "-usa.jpg", "-" & NumeroMais4.ToString.PadLeft(3, "0"c) & "-usa.jpg")
                                             Dim NomeNovoComPTBRNumeracaoCorrigidaMaisQuatro As String = Replace(NomeNovoNumeracaoCorrigidaMaisQuatro.ToString, "-usa.jpg", "-ptbr.jpg")
                                             If System.IO.File.Exists(DirDiretorio.FullName & NomeNovoComPTBRNumeracaoCorrigidaMaisQuatro.ToString) = True Then
                                                 Me.Size = New System.Drawing.Size(1128, 764)

@@ -536,10 +536,10 @@ Salta:
                         ' Without "$" in the expression, the loop still runs but does nothing.
                         If ExpressaoOriginal.ToString.Contains("$") Then
                             ' PadLeft never shortens: K = 100 at width 2 stays "100".
-                            ExpressaoOriginalModificada = Replace(ExpressaoOriginal, "$", K.ToString.PadLeft(KX, "0").ToString)
+                            ExpressaoOriginalModificada = Replace(ExpressaoOriginal, "$", K.ToString.PadLeft(KX, "0"))
                             ' A quick test that the padded number appears anywhere in RTBOfile.
                             ' With RTBOfileAtivo False, every number passes.
-                            If RTBOfile.ToString.Contains(K.ToString.PadLeft(KX, "0").ToString) Or RTBOfileAtivo = False Then ' Caso seja satisfatório para o item "SIM ao texto de procura"
+                            If RTBOfile.Contains(K.ToString.PadLeft(KX, "0")) Or RTBOfileAtivo = False Then ' Caso seja satisfatório para o item "SIM ao texto de procura"
                                 ' Level 2 wins when both boxes are checked; level 3 runs only when
                                 ' level 2 is off.
                                 If CheckBoxLoopingDigitos2.Checked = True Then
@@ -581,8 +581,8 @@ Salta:
                         Exit For
                     End If
                     If ExpressaoOriginal.ToString.Contains("$") Then
-                        ExpressaoOriginalModificada = Replace(ExpressaoOriginal, "$", K.ToString.PadLeft(KX, "0").ToString)
-                        If RTBOfile.ToString.Contains(K.ToString.PadLeft(KX, "0").ToString) Or RTBOfileAtivo = False Then ' Caso seja satisfatório para o item "SIM ao texto de procura"
+                        ExpressaoOriginalModificada = Replace(ExpressaoOriginal, "$", K.ToString.PadLeft(KX, "0"))
+                        If RTBOfile.Contains(K.ToString.PadLeft(KX, "0")) Or RTBOfileAtivo = False Then ' Caso seja satisfatório para o item "SIM ao texto de procura"
                             If CheckBoxLoopingDigitos2.Checked = True Then
                                 TurboFaseB2(ExpressaoOriginalModificada, c, L, K, M, LX, KX, MX)
                             ElseIf CheckBoxLoopingDigitos3.Checked = True Then ' caso o programa 'pule' para o nível 3 em vez de parar no 2.

@@ -62,11 +62,11 @@ Partial Public Class Form1
                         If ExpressaoOriginal.ToString.Contains("#") Then
                             ' The 1 is the start position, not a count, so every '#' gets the same
                             ' number. For example, "a#b#" with L = 7 and LX = 3 gives "a007b007".
-                            X = Replace(ExpressaoOriginal, "#", L.ToString.PadLeft(LX, "0").ToString, 1)
+                            X = Replace(ExpressaoOriginal, "#", L.ToString.PadLeft(LX, "0"), 1)
                             ' The number alone is checked before the full name is built. With
                             ' RTBOfileAtivo False every number passes. Or does not short-circuit,
                             ' so Contains runs either way.
-                            If RTBOfile.ToString.Contains(L.ToString.PadLeft(LX, "0").ToString) Or Not RTBOfileAtivo Then
+                            If RTBOfile.Contains(L.ToString.PadLeft(LX, "0")) Or Not RTBOfileAtivo Then
                                 If CheckBoxLoopingDigitos3.Checked = True Then
                                     ' The full-name check is left to TurboFaseB3, which fills '%'
                                     ' and checks each name it builds.
@@ -115,8 +115,8 @@ Partial Public Class Form1
                     End If
 
                     If ExpressaoOriginal.ToString.Contains("#") Then
-                        X = Replace(ExpressaoOriginal, "#", L.ToString.PadLeft(LX, "0").ToString, 1)
-                        If RTBOfile.ToString.Contains(L.ToString.PadLeft(LX, "0").ToString) Or Not RTBOfileAtivo Then
+                        X = Replace(ExpressaoOriginal, "#", L.ToString.PadLeft(LX, "0"), 1)
+                        If RTBOfile.Contains(L.ToString.PadLeft(LX, "0")) Or Not RTBOfileAtivo Then
                             If CheckBoxLoopingDigitos3.Checked = True Then
                                 TurboFaseB3(X, c, L, K, M, LX, KX, MX)
                             Else
@@ -206,8 +206,8 @@ Partial Public Class Form1
                         If ExpressaoOriginal.ToString.Contains("%") Then
                             ' Start position 1 with no count replaces every '%' with the same
                             ' number. For example, M = 5 and MX = 2 gives "05" in each.
-                            X = Replace(ExpressaoOriginal, "%", M.ToString.PadLeft(MX, "0").ToString, 1)
-                            If RTBOfile.ToString.Contains(M.ToString.PadLeft(MX, "0").ToString) Or Not RTBOfileAtivo Then
+                            X = Replace(ExpressaoOriginal, "%", M.ToString.PadLeft(MX, "0"), 1)
+                            If RTBOfile.Contains(M.ToString.PadLeft(MX, "0")) Or Not RTBOfileAtivo Then
                                 ' Every combination of these two checkboxes leads to the same
                                 ' check and call. The outcome depends only on the RTBOfile filter.
                                 If CheckBoxLoopingDigitos1.Checked Then
@@ -272,8 +272,8 @@ Partial Public Class Form1
                     End If
 
                     If ExpressaoOriginal.ToString.Contains("%") Then
-                        X = Replace(ExpressaoOriginal, "%", M.ToString.PadLeft(MX, "0").ToString, 1)
-                        If RTBOfile.ToString.Contains(M.ToString.PadLeft(MX, "0").ToString) Or Not RTBOfileAtivo Then
+                        X = Replace(ExpressaoOriginal, "%", M.ToString.PadLeft(MX, "0"), 1)
+                        If RTBOfile.Contains(M.ToString.PadLeft(MX, "0")) Or Not RTBOfileAtivo Then
                             If CheckBoxLoopingDigitos1.Checked Then
                                 If CheckBoxLoopingDigitos2.Checked Then
                                     LabelAndamentodasBuscas.Text = "...verificando existência de " & X.ToString
@@ -374,24 +374,24 @@ Partial Public Class Form1
                 LabelFase.Text = "1.1"
 
                 'Desmarca caso esteja marcado 1
-                If TextBoxExpressaoOriginal.Text.ToString.Contains("$") Then
+                If TextBoxExpressaoOriginal.Text.Contains("$") Then
 
                 Else
                     CheckBoxLoopingDigitos1.Checked = False
                 End If
-                If TextBoxExpressaoOriginal.Text.ToString.Contains("#") Then
+                If TextBoxExpressaoOriginal.Text.Contains("#") Then
 
                 Else
                     CheckBoxLoopingDigitos2.Checked = False
                 End If
-                If TextBoxExpressaoOriginal.Text.ToString.Contains("%") Then
+                If TextBoxExpressaoOriginal.Text.Contains("%") Then
 
                 Else
                     CheckBoxLoopingDigitos3.Checked = False
                 End If
 
                 'Desmarca caso esteja marcado 2
-                If TextBoxExpressaoOriginal.Text.ToString.Contains("?") Then
+                If TextBoxExpressaoOriginal.Text.Contains("?") Then
 
                 Else
                     CheckBoxCaractereCoringa1.Checked = False
